@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 ''' <summary>
 ''' Row 0 holds X positions and column 0 holds Y positions; cell (0,0) is unused.

@@ -41,7 +41,7 @@ Public Class KICADownloader
 
         Dim maxDate As Date = Nothing
         Dim dirs = Directory.GetDirectories(UserPath, "*ou=MOHW*", SearchOption.TopDirectoryOnly)
-        For Each dir In dirs
+        For Each dir As String In dirs
             Dim kmCertFile = dir + "\kmCert.der"
             If File.Exists(kmCertFile) Then
                 Dim [cDate] = FileDateTime(kmCertFile)

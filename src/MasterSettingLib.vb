@@ -1,29 +1,29 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
-Public Class MasterSettingLib
-    Public Shared Sub ListLoad_Spread_FromList(sv As FarPoint.Win.Spread.SheetView, list As List(Of String))
+Public Module MasterSettingLib
+    Public Sub ListLoad_Spread_FromList(sv As FarPoint.Win.Spread.SheetView, list As List(Of String))
         ' Rows past the list count keep their old values.
         For i As Integer = 0 To list.Count - 1 Step 1
             sv.Cells(i, 0).Value = list(i)
         Next
     End Sub
-    Public Shared Sub ListLoad_Spread_FromDic(sv As FarPoint.Win.Spread.SheetView, dic As Dictionary(Of Integer, String))
+    Public Sub ListLoad_Spread_FromDic(sv As FarPoint.Win.Spread.SheetView, dic As Dictionary(Of Integer, String))
         ' Rows follow key order, not insertion order, and gaps in keys leave no blank rows: keys 5
         ' and 2 put key 2's text in row 0.
         Dim list As List(Of String) = dic.OrderBy(Function(s) s.Key).Select(Function(s) s.Value).ToList
         ListLoad_Spread_FromList(sv, list)
     End Sub
-    Public Shared Sub SpreadClear(sv As FarPoint.Win.Spread.SheetView)
+    Public Sub SpreadClear(sv As FarPoint.Win.Spread.SheetView)
         sv.ClearRange(0, 0, sv.RowCount - 1, 1, True)
     End Sub
-    Public Shared Sub CheckBoxSaveFunc(myCheckbox As DevComponents.DotNetBar.Controls.CheckBoxX, Code As String, Myung As String)
+    Public Sub CheckBoxSaveFunc(myCheckbox As DevComponents.DotNetBar.Controls.CheckBoxX, Code As String, Myung As String)
         If myCheckbox.Checked Then
             clsBaseList.Replace(Code, Myung)
         Else
             clsBaseList.Delete(Code, Myung)
         End If
     End Sub
-    Public Shared Function CellStringToList(sv As FarPoint.Win.Spread.SheetView, Optional col As Integer = 0) As List(Of String)
+    Public Function CellStringToList(sv As FarPoint.Win.Spread.SheetView, Optional col As Integer = 0) As List(Of String)
         Dim result As New List(Of String)
         For i As Integer = 0 To sv.RowCount - 1 Step 1
             ' Empty cells trim to "" and are skipped.
@@ -35,4 +35,4 @@ Public Class MasterSettingLib
         Return result
     End Function
 
-End Class
+End Module

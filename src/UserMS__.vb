@@ -91,7 +91,7 @@ Public Class UserMS병동
     Private dicChkActing As New Dictionary(Of String, CheckBoxX)
     Private dicChkActingH As New Dictionary(Of String, CheckBoxX)
 
-    Public Sub Load_Data()
+    Public Sub Load_Data() Implements IMasterSetting.Load_Data
 
         chk전송간호기록.Checked = BaseListR.전송간호기록
         chk병동_NDE.Checked = BaseListR.병동.간호시간순서NDE
@@ -114,7 +114,7 @@ Public Class UserMS병동
 
     End Sub
 
-    Public Sub Save_Data()
+    Public Sub Save_Data() Implements IMasterSetting.Save_Data
 
         ' This setting is written to group JW under y_마약향정간호사사인, but it is read back from
         ' BaseListR.지원실.

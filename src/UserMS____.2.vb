@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class UserMS_정신과
     Implements IMasterSetting

@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class UserMS_진료실
     Implements IMasterSetting

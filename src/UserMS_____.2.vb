@@ -1,8 +1,8 @@
 Option Explicit On
 
 Imports System.Windows.Forms
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModCommon
+Imports cspModCommon.modCommon
+Imports cspModCommon
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
@@ -109,8 +109,8 @@ Public Class UserMS_음성호출
         With sprJRforVC.Sheets(0)
             Dim strWhere As String
             Dim lstDoc As List(Of DoctorModel)
-            strWhere = pelnodexModCommon.DoctorData.GetWhereSql_InDoctor(Date.Now.ToString("yyyyMMdd"))
-            lstDoc = pelnodexModCommon.DoctorData.GetList("doctor_code, doctor_myung", $"{strWhere} AND doctor_etc3 <> '1' ORDER BY doctor_code")
+            strWhere = cspModCommon.DoctorData.GetWhereSql_InDoctor(Date.Now.ToString("yyyyMMdd"))
+            lstDoc = cspModCommon.DoctorData.GetList("doctor_code, doctor_myung", $"{strWhere} AND doctor_etc3 <> '1' ORDER BY doctor_code")
 
             If lstDoc.Count > 0 Then
                 .RowCount = lstDoc.Count

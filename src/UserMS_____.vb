@@ -1,7 +1,7 @@
 Imports DevComponents.DotNetBar.Controls
 
-Imports pelnodexModCommon.clsBaseList
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon.clsBaseList
+Imports cspModCommon.modCommon
 
 Public Class UserMS_공통서식
     Implements IMasterSetting

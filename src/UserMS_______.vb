@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class UserMS_실손보험청구
     Implements IMasterSetting

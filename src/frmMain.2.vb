@@ -3,22 +3,22 @@ Imports System.IO
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win
-Imports pelnodexModComSpread.clsModComSpread
-Imports pelnodexModCommon.modCommon
+Imports cspModComSpread.clsModComSpread
+Imports cspModCommon.modCommon
 Imports Newtonsoft.Json.Linq
 Imports System.Security.Cryptography
-Imports pelnodexModCommon.WSRECORD
+Imports cspModCommon.WSRECORD
 Imports ConvenientLib.Common
 Imports System.Net.Sockets
 Imports ConvenientLib.MessageSocket
 Imports System.Threading.Tasks
-Imports pelnodexVarSetup
+Imports cspVarSetup
 Imports System.Data.OleDb
 Imports System.Security
 Imports NetFwTypeLib
 Imports System.Threading
 
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspVarSetup.clsVarSetup
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -82,7 +82,7 @@ Partial Public Class frmMain
         MenuDisplay("홈")
 
         '공지사항테이블 유무검색
-        pelnodexModCommon.modCommon.TableCreate(pelnodexModCommon.modCommon.myCon, "", WSREC.DBDir, "noticehosp")
+        cspModCommon.modCommon.TableCreate(cspModCommon.modCommon.myCon, "", WSREC.DBDir, "noticehosp")
 
         ' The sub panel covers the main panel exactly at the same location and size.
         Me.mtpnlSub.Location = Me.mtpnlMain.Location
@@ -111,7 +111,7 @@ Partial Public Class frmMain
         Try
             ' A logAuto of 0 means no login row was recorded, so no logout row is written.
             If CurrentUserRecord.logAuto <> 0 Then
-                pelnodexModCommon.modCommon.LoginLogInsert_Out(CurrentUserRecord.logAuto, CurrentUserRecord, "")
+                cspModCommon.modCommon.LoginLogInsert_Out(CurrentUserRecord.logAuto, CurrentUserRecord, "")
             End If
             If Not _clsAddServiceAD Is Nothing Then
                 _clsAddServiceAD.FrmAddServiceADClose()
@@ -226,7 +226,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub AddServiceAD() '20200110
-        _clsAddServiceAD = New pelnodexAddServiceAD.clsAddServiceAD
+        _clsAddServiceAD = New cspAddServiceAD.clsAddServiceAD
         _clsAddServiceAD.AddSerivceADShow(Me, CurrentUserRecord.ID)
     End Sub
 
@@ -254,13 +254,13 @@ Partial Public Class frmMain
         Dim strMachine = ""
         ' KT is checked before LG, so if both are listed the KT manager is used. The link starts
         ' only when this computer's name is listed under the chosen manager.
-        If pelnodexModCommon.ClsBaseList.Exists("통화매니저통신사", "KT") Then
+        If cspModCommon.ClsBaseList.Exists("통화매니저통신사", "KT") Then
             strMachine = "통화매니저"
-        ElseIf pelnodexModCommon.ClsBaseList.Exists("통화매니저통신사", "LG") Then
+        ElseIf cspModCommon.ClsBaseList.Exists("통화매니저통신사", "LG") Then
             strMachine = "통화매니저_LG"
         End If
         If Not strMachine = "" Then
-            If pelnodexModCommon.ClsBaseList.Exists(strMachine, My.Computer.Name) Then
+            If cspModCommon.ClsBaseList.Exists(strMachine, My.Computer.Name) Then
                 Task.Run(Sub()
                              Try
                                  ' This loop has no exit condition. It checks the connection every

@@ -1,8 +1,8 @@
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModCommon.Controls
+Imports cspModCommon
+Imports cspModCommon.modCommon
+Imports cspModCommon.Controls
 Imports DevComponents.DotNetBar
-Imports pelnodexModCommon.qVB
+Imports cspModCommon.qVB
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -46,8 +46,8 @@ Partial Public Class frmMain
         Const viewNames As String = "view_input_header,view_input_data"
 
         For Each view In viewNames.Split(",")
-            TableCreate(myCon, New List(Of pelnodexVarSetup.clsVarSetup.CreateTableRecord) From {
-                               New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, view, String.Empty, True, "input")
+            TableCreate(myCon, New List(Of cspVarSetup.clsVarSetup.CreateTableRecord) From {
+                               New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, view, String.Empty, True, "input")
                            })
         Next
     End Sub

@@ -1,13 +1,11 @@
-Imports pelnodexModCommon
-Imports pelnodexLogin
+Imports cspModCommon
+Imports cspLogin
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-
-    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vkey As Integer) As Short
 
     Private Sub btnHnotice_Click(sender As Object, e As EventArgs) Handles btnHnotice.Click
         noticeHospLoad(cmbHnotice.SelectedIndex, Trim(txtHnotice.Text))

@@ -3,7 +3,7 @@ Imports FarPoint.CalcEngine
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Partial Public Class frmMainPrints
     Inherits DevExpress.XtraBars.FluentDesignSystem.FluentDesignForm

@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class frmMasterSetting
     Public Sub New()

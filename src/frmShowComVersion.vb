@@ -1,10 +1,10 @@
 #Region "Option & Import"
 Option Explicit On
 
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModCommon.WriteLogger
-Imports pelnodexModCommon.ModFuncDB
-Imports pelnodexModCommon
+Imports cspModCommon.modCommon
+Imports cspModCommon.WriteLogger
+Imports cspModCommon.ModFuncDB
+Imports cspModCommon
 
 
 Imports System.Data.SqlClient

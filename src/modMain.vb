@@ -680,8 +680,8 @@ Module modMain
             LogIn("TabletPC", CurrentUserRecord, 2, "", "", True)
             Return False
         Else
-            Dim manual = New Manual.ManualMiddleWare(Manual.SetupKind.telteDex)
-            manual.Setup()
+            Dim manualWare = New Manual.ManualMiddleWare(Manual.SetupKind.telteDex)
+            manualWare.Setup()
             InstallProgramCheck()
 
             AlterTable()
@@ -1539,7 +1539,7 @@ nextStep:
     End Function
 
     Public Function LoginAuthority(ByVal Program As String, Optional ByRef tUser As String = "", Optional ByRef disLogin As String = "", Optional ByVal mainLogin As Boolean = False, Optional ByVal Etc1 As String = "") As Boolean
-        Dim login As New clsLogin
+        Dim loginObj As New clsLogin
         Msg("LoginAuthority")
 
         If WSREC.PassYn = True Then
@@ -1552,9 +1552,9 @@ nextStep:
                         SessionUserRecord = New userRecord
                         SessionUserRecord = CurrentUserRecord
                         Msg("LoginAuthority_M_3")
-                        LoginAuthority = login.LoginAuth(WSREC, myCon, SessionUserRecord, Program)
+                        LoginAuthority = loginObj.LoginAuth(WSREC, myCon, SessionUserRecord, Program)
                         Msg("LoginAuthority_M_4")
-                        login = Nothing
+                        loginObj = Nothing
                         tUser = SessionUserRecord.ID
                         usrR = Nothing
                         Exit Function

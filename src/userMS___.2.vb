@@ -1,6 +1,6 @@
 Imports System.IO
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon
+Imports cspModCommon.modCommon
 Imports System.Drawing.Imaging
 
 ''' <summary>

@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class userMS_청구
     Implements IMasterSetting

@@ -1,5 +1,5 @@
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon
+Imports cspModCommon.modCommon
 Imports FarPoint.Win.Spread.CellType
 
 ''' <summary>

@@ -161,7 +161,7 @@ Public Class ManualMiddleWare
                 If existControlManual Then
                     For Each ctlManual In manual.ControlModels
                         ' Controls that cannot be found are skipped silently.
-                        Dim findCtl = New telteDex.FindControl(manual.ProjectName.ToString(), manual.FormName.ToString(), ctlManual.ControlName)
+                        Dim findCtl = New FindControl(manual.ProjectName.ToString(), manual.FormName.ToString(), ctlManual.ControlName)
                         Dim ctl As Control = Nothing
                         If findCtl.TryGetControl(form, ctl) Then
                             AddHandler ctl.KeyUp, AddressOf ManualCall_ControlKeyUp

@@ -1,0 +1,14 @@
+#!/bin/bash
+# The test command: builds the program, its stand-ins and the tests, starts MariaDB and an Xvfb screen
+# when they are not running, and runs the tests under Mono.
+cd "$(dirname "$0")/.."
+set -o pipefail
+dotnet build telteDex.sln -nologo -v q 2>&1 | grep -E ' error |Build succeeded|Time Elapsed' ; [ "${PIPESTATUS[0]}" = 0 ] || exit 1
+bash src/db/setup-db.sh || exit 1
+if [ -z "${DISPLAY:-}" ]; then
+    export DISPLAY=:77
+    pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
+    sleep 1
+fi
+export MONO_IOMAP=all
+cd tests/bin && mono xunit.console.exe telteDex.Tests.dll -noappdomain -parallel none
