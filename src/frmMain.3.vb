@@ -139,6 +139,7 @@ Partial Public Class frmMain
                              m.GroupSeq & "," &
                              m.DisLogin & "," &
                              m.Etc1
+                    RemoveHandler mm.Click, AddressOf Create_MtPnlSubItems
                     AddHandler mm.Click, AddressOf Create_MtPnlSubItems
                 End If
             Next

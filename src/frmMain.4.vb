@@ -173,7 +173,7 @@ Partial Public Class frmMain
     Private Sub btnSettingSub_Click(sender As Object, e As EventArgs) Handles _
         btnSettingSub1.Click, btnSettingSub2.Click, btnSettingSub3.Click, btnSettingSub4.Click, btnSettingSub5.Click,
         btnUpdateSub0.Click, btnUpdateSub1.Click, btnUpdateSub2.Click, btnUpdateSub3.Click, btnUpdateSub4.Click, _
-        btnUpdateSub5.Click
+        btnUpdateSub5.Click, btnUpdateSub8.Click
         ' The button caption is the program name matched against pro_myung, so changing a caption
         ' changes which program starts.
         ProgramStart(sender.Text)

@@ -209,10 +209,10 @@ AND re_dc <> '1' ", Date.Now)
         Dim PWD As String
         Dim SERVER As String
 
-        Port = "3108"
-        UID = "root"
-        PWD = "<DB_PASSWORD>"
-        SERVER = "203.0.113.10"
+        Port = IniFile_Read(BasePath & "\SuClient.ini", "CPM", "Port")
+        UID = IniFile_Read(BasePath & "\SuClient.ini", "CPM", "User")
+        PWD = IniFile_Read(BasePath & "\SuClient.ini", "CPM", "Password")
+        SERVER = IniFile_Read(BasePath & "\SuClient.ini", "CPM", "Server")
 
         Try
             Dim Context As String
@@ -541,12 +541,11 @@ AND su_computer = @Computer", New With {.YKiho = WKSREC(1).Yoyangno, .Computer =
 
     Private Sub btnMasterSetting_Click(sender As Object, e As EventArgs) Handles btnMasterSetting.Click
         '2023-12-15
-        Const dllFileName As String = "pelnodexBojo.dll"
-        Const className As String = "clsBojo"
-
-        Dim dllBojo = DllRef(dllFileName, className)
-        ' ReloadSettings is passed in so the master-setting window can call it back after changes.
-        dllBojo.ShowMasterSetting(CurrentUserRecord, New System.Action(AddressOf ReloadSettings))
+        Using frm As New frmMasterSetting
+            frm.ShowDialog(Me)
+        End Using
+        ' frmMasterSetting re-reads the base list when it saves; the caption is refreshed here.
+        MenuCaption()
     End Sub
 
     Private Sub btnDataMove_Click(sender As Object, e As EventArgs) Handles btnDataMove.Click

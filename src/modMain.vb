@@ -1803,7 +1803,7 @@ nextStep:
 
     End Function
 
-    Private Sub IRChuga_20150601()
+    Friend Sub IRChuga_20150601()
         Dim sql As String
         Dim Dt As DataTable
 
@@ -1911,7 +1911,7 @@ nextStep:
 
     End Sub
 
-    Private Sub IRChuga_20170926()
+    Friend Sub IRChuga_20170926()
         Dim sql As String
         Dim Dt As DataTable
 

@@ -3,7 +3,8 @@
 # when they are not running, and runs the tests under Mono.
 cd "$(dirname "$0")/.."
 set -o pipefail
-dotnet build telteDex.sln -nologo -v q 2>&1 | grep -E ' error |Build succeeded|Time Elapsed' ; [ "${PIPESTATUS[0]}" = 0 ] || exit 1
+dotnet build tests/telteDex.Tests.vbproj -nologo -v q || exit 1
+dotnet build stubs/suite/suite.proj -nologo -v q -p:SuiteOutDir="$PWD/tests/bin/" || exit 1
 bash src/db/setup-db.sh || exit 1
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:77

@@ -1,0 +1,70 @@
+Imports System.Globalization
+Imports cspModCommon
+Imports ConvenientLib.Common.Utils
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+'''  A/S 계약 확인 (modMain.FirstLoad)
+'''  중앙서버(cpm, SuClient.ini [CPM])의 cs 테이블에서 병원(cs_gubun = '001', cs_code = 요양기관번호)의
+'''  A/S 계약 만료일(cs_asymd, yyyyMMdd)을 읽는다.
+''' </summary>
+Public Class ClickAS
+
+    Public Enum Result
+        ''' <summary>A/S 계약 없음: 프로그램을 시작하지 않는다.</summary>
+        NoData
+        ''' <summary>A/S 계약 유효</summary>
+        Success
+        ''' <summary>A/S 계약 만료: 업데이트 확인 후 시작한다.</summary>
+        Expired
+    End Enum
+
+    Public Function Check(ByVal 요양기관번호 As String) As Result
+        If Trim(요양기관번호 & "") = "" Then Return Result.NoData
+
+        Dim asYmd As String
+        Try
+            asYmd = AsEndYmdRead(Trim(요양기관번호))
+        Catch ex As Exception
+            ' 중앙서버에 물을 수 없으면 계약을 확인할 수 없으므로 계약 없음으로 본다.
+            LogUtils.Save(ex.ToString())
+            Return Result.NoData
+        End Try
+
+        Dim asEnd As Date
+        If Not Date.TryParseExact(Trim(asYmd & ""), "yyyyMMdd", CultureInfo.InvariantCulture, DateTimeStyles.None, asEnd) Then
+            Return Result.NoData
+        End If
+
+        If asEnd >= Date.Today Then
+            Return Result.Success
+        End If
+        Return Result.Expired
+    End Function
+
+    ' 계약 행이 없으면 Nothing
+    Private Function AsEndYmdRead(ByVal yoyangkiho As String) As String
+        Dim IniFile As String = BasePath & "\SuClient.ini"
+        Dim port As UInteger = CUInt(Val(IniFile_Read(IniFile, "CPM", "Port")))
+        If port = 0 Then port = 3306
+        Dim csb As New MySqlConnectionStringBuilder With {
+            .Server = IniFile_Read(IniFile, "CPM", "Server"),
+            .Port = port,
+            .UserID = IniFile_Read(IniFile, "CPM", "User"),
+            .Password = IniFile_Read(IniFile, "CPM", "Password"),
+            .Database = IniFile_Read(IniFile, "CPM", "Database"),
+            .CharacterSet = "utf8mb4"
+        }
+
+        Using conn As New MySqlConnection(csb.ConnectionString)
+            conn.Open()
+            Using cmd As New MySqlCommand("SELECT cs_asymd FROM cs WHERE cs_gubun = '001' AND cs_code = @cs_code", conn)
+                cmd.Parameters.AddWithValue("@cs_code", yoyangkiho)
+                Dim value As Object = cmd.ExecuteScalar()
+                If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
+                Return CStr(value)
+            End Using
+        End Using
+    End Function
+
+End Class
