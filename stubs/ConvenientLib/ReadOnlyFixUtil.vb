@@ -30,7 +30,7 @@ Namespace Global.ConvenientLib.Common.Utils
                     .UserID = IniRead(ini, "DB", "User", ""),
                     .Password = IniRead(ini, "DB", "Password", ""),
                     .CharacterSet = "utf8mb4",
-                    .SslMode = MySqlSslMode.None
+                    .SslMode = MySqlSslMode.Disabled
                 }
                 Using con As New MySqlConnection(csb.ConnectionString)
                     con.Open()

@@ -39,6 +39,25 @@ Namespace Global.DevComponents.DotNetBar
             End Set
         End Property
 
+        ''' <summary>The caption; the text markup tags &lt;b&gt;, &lt;u&gt; and &lt;font color=...&gt; set bold, underline and colour and are not shown.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                If value IsNot Nothing AndAlso value.Contains("<") AndAlso value.Contains(">") Then
+                    Dim st As FontStyle = Font.Style
+                    If value.Contains("<b>") Then st = st Or FontStyle.Bold
+                    If value.Contains("<u>") Then st = st Or FontStyle.Underline
+                    If st <> Font.Style Then Font = New Font(Font, st)
+                    Dim m = System.Text.RegularExpressions.Regex.Match(value, "<font\s+color=""?(#[0-9A-Fa-f]{6})""?")
+                    If m.Success Then ForeColor = ColorTranslator.FromHtml(m.Groups(1).Value)
+                    value = System.Text.RegularExpressions.Regex.Replace(value, "<[^>]+>", "")
+                End If
+                MyBase.Text = value
+            End Set
+        End Property
+
         ''' <summary>The image; drawn at ImageFixedSize when that is set.</summary>
         Public Shadows Property Image As Image
             Get

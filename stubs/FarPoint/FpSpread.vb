@@ -825,7 +825,6 @@ Namespace Global.FarPoint.Win.Spread
         Public Sub SafePrint(spread As FpSpread, sheetIndex As Integer)
             If spread Is Nothing Then spread = Me
             Dim sh = spread.Sheets(sheetIndex)
-            Dim info = sh.PrintInfo
             Dim text = SheetText(sh)
             Dim stamp = Date.Now.ToString("yyyyMMdd_HHmmss")
             _printNumber += 1
