@@ -821,11 +821,6 @@ Namespace Global.cspModCommon
             Return False
         End Function
 
-        ''' <summary>창 그리기를 멈추는 Win32 호출 대신: 여기서는 아무것도 막지 않고 True.</summary>
-        Public Function LockWindowUpdate(ByVal hWnd As IntPtr) As Boolean
-            Return True
-        End Function
-
         ''' <summary>typeName 의 컨트롤을 만들어 parent 에 넣고 돌려준다.</summary>
         Public Function AddControl(ByVal parent As Object, ByVal typeName As String) As Control
             Dim t As Type = Type.GetType(typeName)
