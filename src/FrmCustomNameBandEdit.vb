@@ -24,4 +24,9 @@ Public Class FrmCustomNameBandEdit
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
     End Sub
+
+    Private Sub FrmCustomNameBandEdit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' The caller does not dispose it (np stays readable), and under Mono the finalizer of an undisposed dialog fails.
+        Me.Dispose()
+    End Sub
 End Class

@@ -65,7 +65,7 @@ Public Class KICADownloader
     Private Sub SetDirectoryInfo()
         _appDi = New DirectoryInfo(Path.Combine(certDirSeek(), "NPKI", "KICA"))
 
-        Dim programFiles = Environment.GetEnvironmentVariable("ProgramFiles").TrimEnd(" (x86)".ToCharArray())
+        Dim programFiles = If(Environment.GetEnvironmentVariable("ProgramFiles"), "").TrimEnd(" (x86)".ToCharArray())
         _progDi = New DirectoryInfo(Path.Combine(programFiles, "NPKI", "KICA"))
 
         _tempDi = New DirectoryInfo(Path.Combine(Application.StartupPath, "temp"))

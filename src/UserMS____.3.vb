@@ -163,7 +163,8 @@ Public Class UserMS_진료실
     Private Sub cmbFCKwamok_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFCJinchal.SelectedIndexChanged
         ' The control must sit on a frmMasterSetting. Any other parent fails here.
         Dim fm = CType(Me.ParentForm, frmMasterSetting)
-        If fm.LoadChk Then
+        ' Under Mono the combo fills in the constructor, before the control sits on the form.
+        If fm IsNot Nothing AndAlso fm.LoadChk Then
             FirstChartHangmokSet()
         End If
     End Sub

@@ -52,6 +52,8 @@ Public Class UserMS_공통서식
     Private Sub chkCFPart_CheckedChanged(sender As Object, e As EventArgs) Handles chkCFPart.CheckedChanged, chkCFAll.CheckedChanged
         ' Both boxes share this handler. The unchecked sender is ignored.
         If sender.Checked = False Then Exit Sub
+        ' Only one of the two may stay checked: Save_Data reads chkCFAll first.
+        If sender Is chkCFPart Then chkCFAll.Checked = False Else chkCFPart.Checked = False
 
         gb_cfPart.Enabled = chkCFPart.Checked
         If chkCFPart.Checked = True Then

@@ -53,4 +53,9 @@ Public Class frmBasePath
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
     End Sub
+
+    Private Sub frmBasePath_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' SuClientCheck does not dispose it, and under Mono the finalizer of an undisposed dialog fails.
+        Me.Dispose()
+    End Sub
 End Class

@@ -1,8 +1,6 @@
 ' frmMain의 나머지 부분: 연동(굿닥/똑닥/메디홈/통화매니저) 초기화, 데이터베이스 체크, 하위메뉴 타일, 메뉴 버튼 이벤트.
 Imports System.IO
 Imports System.IO.Compression
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
 Imports MySql.Data.MySqlClient
 Imports cspModCommon
@@ -16,12 +14,12 @@ Partial Public Class frmMain
     ''' <summary>
     ''' 통화매니저(CTI) 프로그램과의 연결. 포트는 이 컴퓨터의 baselist 통화매니저 행(bl_myung)에서 읽는다.
     ''' </summary>
-    Private ReadOnly CallManagerSocketClient As New MessageSocketClient(CallManagerPort())
+    Private ReadOnly CallManagerSocketClient As New ConvenientLib.MessageSocket.SocketClient("127.0.0.1", CallManagerPort())
 
     ''' <summary>
     ''' 메디홈 프로그램과의 연결. 메디홈(실손보험청구)을 쓸 때만 GoodocInitialize에서 만든다.
     ''' </summary>
-    Private MediHomeSocketClient As MessageSocketClient
+    Private MediHomeSocketClient As ConvenientLib.MessageSocket.SocketClient
 
     ''' <summary>
     ''' 데이터베이스 체크가 도는 동안 다시 시작되지 않게 한다.
@@ -71,7 +69,7 @@ Partial Public Class frmMain
         If WSREC.MedihomeUsePC = "Y" AndAlso BaseListR.실손보험청구.CIcorpName <> "" Then
             Dim nPort As Integer = CInt(Val(BaseListR.실손보험청구.CIport))
             If nPort > 0 Then
-                Dim client As New MessageSocketClient(nPort) With {.ReceiveMessage = AddressOf MediHomeReceiveMain}
+                Dim client As New ConvenientLib.MessageSocket.SocketClient("127.0.0.1", nPort) With {.ReceiveMessage = AddressOf MediHomeReceiveMain}
                 MediHomeSocketClient = client
                 Medihome = client
                 Task.Run(Sub()
@@ -776,148 +774,6 @@ ORDER BY su_computer", cCon)
         computer = choices(n - 1).Item2
         Return choices(n - 1).Item1
     End Function
-
-#End Region
-
-#Region "소켓"
-
-    ''' <summary>
-    ''' 이 컴퓨터(127.0.0.1)의 다른 프로그램과 한 줄(UTF-8, LF)씩 글을 주고받는 TCP 연결.
-    ''' 연결하지 못하면 조용히 끊긴 상태로 남는다.
-    ''' </summary>
-    Public Class MessageSocketClient
-        Private ReadOnly _port As Integer
-        Private ReadOnly _lock As New Object
-        Private _client As TcpClient
-        Private _writer As StreamWriter
-        Private _connected As Boolean
-
-        ''' <summary>받은 글 한 줄. 소켓 스레드에서 불린다.</summary>
-        Public Property ReceiveMessage As Action(Of String)
-        ''' <summary>연결된 뒤 끊겼을 때. 소켓 스레드에서 불린다.</summary>
-        Public Property OnSocketClosed As Action
-
-        Public Sub New(ByVal port As Integer)
-            _port = port
-        End Sub
-
-        Public ReadOnly Property IsConnected As Boolean
-            Get
-                SyncLock _lock
-                    Return _connected
-                End SyncLock
-            End Get
-        End Property
-
-        Public Sub CreateSocket()
-            SyncLock _lock
-                CloseClient()
-                _client = New TcpClient()
-            End SyncLock
-        End Sub
-
-        Public Sub Start()
-            If _port <= 0 OrElse _port > 65535 Then Exit Sub
-
-            Dim client As TcpClient
-            SyncLock _lock
-                If _connected Then Exit Sub
-                If _client Is Nothing Then _client = New TcpClient()
-                client = _client
-            End SyncLock
-
-            Dim connected As Boolean = False
-            Try
-                Dim connecting As Task = client.ConnectAsync(IPAddress.Loopback, _port)
-                connected = connecting.Wait(2000) AndAlso client.Connected
-            Catch
-                connected = False
-            End Try
-
-            SyncLock _lock
-                If client IsNot _client Then
-                    CloseQuietly(client)
-                    Exit Sub
-                End If
-                If Not connected Then
-                    CloseClient()
-                    Exit Sub
-                End If
-                _writer = New StreamWriter(client.GetStream(), New UTF8Encoding(False)) With {.AutoFlush = True}
-                _connected = True
-            End SyncLock
-
-            Dim reader As New Threading.Thread(Sub() ReadLoop(client)) With {.IsBackground = True}
-            reader.Start()
-        End Sub
-
-        Public Sub Send(ByVal message As String)
-            Dim writer As StreamWriter
-            SyncLock _lock
-                If Not _connected Then Exit Sub
-                writer = _writer
-            End SyncLock
-            Try
-                SyncLock writer
-                    writer.WriteLine(message)
-                End SyncLock
-            Catch
-                ' 끊긴 연결은 ReadLoop가 정리한다.
-            End Try
-        End Sub
-
-        Private Sub ReadLoop(ByVal client As TcpClient)
-            Try
-                Using reader As New StreamReader(client.GetStream(), New UTF8Encoding(False))
-                    Do
-                        Dim line As String = reader.ReadLine()
-                        If line Is Nothing Then Exit Do
-                        If Trim(line) = "" Then Continue Do
-                        Try
-                            ReceiveMessage?.Invoke(line)
-                        Catch ex As Exception
-                            LogUtils.Save(ex.ToString)
-                        End Try
-                    Loop
-                End Using
-            Catch
-            End Try
-
-            Dim wasConnected As Boolean = False
-            SyncLock _lock
-                If client Is _client Then
-                    wasConnected = _connected
-                    CloseClient()
-                End If
-            End SyncLock
-            CloseQuietly(client)
-
-            If wasConnected Then
-                Try
-                    OnSocketClosed?.Invoke()
-                Catch ex As Exception
-                    LogUtils.Save(ex.ToString)
-                End Try
-            End If
-        End Sub
-
-        ' _lock 안에서 부른다.
-        Private Sub CloseClient()
-            _connected = False
-            _writer = Nothing
-            If _client IsNot Nothing Then
-                CloseQuietly(_client)
-                _client = Nothing
-            End If
-        End Sub
-
-        Private Shared Sub CloseQuietly(ByVal client As TcpClient)
-            Try
-                client.Close()
-            Catch
-            End Try
-        End Sub
-    End Class
 
 #End Region
 

@@ -98,6 +98,11 @@ Public Class frmMent
         Me.Close()
     End Sub
 
+    Private Sub frmMent_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' ProgramLoad does not dispose it, and under Mono the finalizer of an undisposed dialog fails.
+        Me.Dispose()
+    End Sub
+
     Private Sub txtHoching_KeyDown(sender As Object, e As KeyEventArgs) Handles txtHoching.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter

@@ -50,7 +50,7 @@ Public Class userMS_접수실
         clsBaseList.Replace("접수실", "보훈아이디", txtBohunID.Text)
         clsBaseList.Replace("접수실", "보훈패스워드", txtBohunPW.Text)
 
-        clsBaseList.Replace("접수실", "접수구분사용", txtBohunID.Text)
+        clsBaseList.Replace("접수실", "접수구분사용", If(chk접수구분사용.Checked, "1", ""))
 
         JupsuGubunSave()
 

@@ -32,12 +32,17 @@ Namespace Global.ConvenientLib.MessageSocket
             End Get
         End Property
 
-        ''' <summary>서버(host:port)에 연결한다. 실패하면 예외.</summary>
+        ''' <summary>서버(host:port)에 연결한다. 연결하지 못하면 끊긴 상태로 남는다 (호출측이 다시 시도한다).</summary>
         Public Sub CreateSocket()
             SyncLock _lock
                 CloseSocket()
                 Dim c As New TcpClient()
-                c.Connect(_host, _port)
+                Try
+                    c.Connect(_host, _port)
+                Catch ex As SocketException
+                    c.Close()
+                    Return
+                End Try
                 _client = c
                 _writer = New StreamWriter(c.GetStream(), New UTF8Encoding(False)) With {.AutoFlush = True}
             End SyncLock

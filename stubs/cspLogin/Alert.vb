@@ -22,11 +22,11 @@ Namespace Global.cspLogin
             End Get
         End Property
 
-        ''' <summary>이 종류의 알림 창이 지금 떠 있으면 True.</summary>
+        ''' <summary>이 종류의 알림 창이 대화상자(모달)로 떠 있으면 True. 알림만 떠 있을 때는 False (타이머가 닫을 수 있다).</summary>
         Public ReadOnly Property IsShownDialogForm As Boolean
             Get
                 Dim f As Form = Current
-                Return f IsNot Nothing AndAlso f.Visible
+                Return f IsNot Nothing AndAlso f.Visible AndAlso f.Modal
             End Get
         End Property
 
