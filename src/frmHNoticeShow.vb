@@ -108,6 +108,10 @@ Public Class frmHNoticeShow
     End Sub
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
-
+        ' As frmNoticeShow does: the body is printed as plain text through frmMainPrints.
+        Dim nt As New NtModel With {.Ymd = Trim(lblYmd.Text), .Title = Trim(lblTitle.Text), .Neyong = txtNotice.Text}
+        Using frm As New frmMainPrints
+            frm.NoticeShowPrintSetting(nt)
+        End Using
     End Sub
 End Class

@@ -4,7 +4,7 @@
 cd "$(dirname "$0")/.."
 set -o pipefail
 dotnet build tests/telteDex.Tests.vbproj -nologo -v q || exit 1
-dotnet build stubs/suite/suite.proj -nologo -v q -p:SuiteOutDir="$PWD/tests/bin/" || exit 1
+dotnet build stubs/suite/suite.proj -nologo -v q -p:SuiteOutDir="$PWD/tests/bin/Debug/" || exit 1
 bash src/db/setup-db.sh || exit 1
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:77
@@ -12,4 +12,4 @@ if [ -z "${DISPLAY:-}" ]; then
     sleep 1
 fi
 export MONO_IOMAP=all
-cd tests/bin && mono xunit.console.exe telteDex.Tests.dll -noappdomain -parallel none
+cd tests/bin/Debug && mono xunit.console.exe telteDex.Tests.dll -noappdomain -parallel none
