@@ -85,7 +85,6 @@ Partial Class frmHNoticeShow
         Me.btnPrint.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.btnPrint.TabIndex = 9
         Me.btnPrint.Text = "출력"
-        Me.btnPrint.Visible = False
         '
         'lblFile1
         '

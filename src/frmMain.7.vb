@@ -527,6 +527,7 @@ Partial Public Class frmMain
     Private Sub btnCertInstall_Click(sender As Object, e As EventArgs) Handles btnCertInstall.Click
         Try
             CertInstall(True)
+            InstallFileCheck("SmartCMS_2.1.7.0.exe")
         Catch ex As Exception
             Msg("공인인증서 설치에 실패했습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
         End Try
@@ -547,9 +548,20 @@ Partial Public Class frmMain
     Private Sub btn청구사전점검설치_Click(sender As Object, e As EventArgs) Handles btn청구사전점검설치.Click
         Try
             PreCheckInstall()
+            If WSREC.preCheckSite = "1" Then InstallFileCheck("setup.exe")
+            If WSREC.preCheckSite = "2" Then InstallFileCheck("PreCheckSetup.exe")
         Catch ex As Exception
             Msg("청구사전점검 설치에 실패했습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' 설치 파일을 받지 못했으면(인터넷 연결 없음 등) 알린다. 받는 함수(IxneNex_HTTPDownLoad)는 실패를 알리지 않는다.
+    ''' </summary>
+    Private Sub InstallFileCheck(ByVal fileName As String)
+        If Not File.Exists(Path.Combine(InstallDirectory, fileName)) Then
+            Msg("설치 파일(" & fileName & ")을 받지 못했습니다." & vbCrLf & "인터넷 연결을 확인하세요.", MessageBoxButtons.OK, 1, "")
+        End If
     End Sub
 
     Private Sub btnSelectComVersion_Click(sender As Object, e As EventArgs) Handles btnSelectComVersion.Click, btnShowComVersion.Click

@@ -57,7 +57,7 @@ Public Class frmNoticeAdd
     Private Sub frmNoticeAdd_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpreadSetCursor(Me)
 
-        dtpYmd.Text = Format(Date.Today, "yyyy-MM-dd")
+        dtpYmd.Value = Format(Date.Today, "yyyy-MM-dd")
         makeDirectory()
         Call ListLoad()
     End Sub

@@ -298,7 +298,7 @@ Module modMain
 
             Case "M0M0000002"
                 AutoUpdate("A")
-                My.Forms.frmMain.MenuCaption()
+                Application.OpenForms.OfType(Of frmMain)().FirstOrDefault()?.MenuCaption() ' 떠 있는 메인메뉴 (New frmMain, My.Forms 기본 인스턴스가 아님)
             Case "M0M0000004"
                 Dim strFile As String = Application.StartupPath & "\cspInstall.exe"
                 If File.Exists(strFile) = False Then
@@ -1042,7 +1042,7 @@ nextStep:
     Friend Sub ReloadSettings()
         DbConLoad(False)
         BaseListDataRead()
-        My.Forms.frmMain.MenuCaption()
+        Application.OpenForms.OfType(Of frmMain)().FirstOrDefault()?.MenuCaption() ' 떠 있는 메인메뉴 (New frmMain, My.Forms 기본 인스턴스가 아님)
     End Sub
 
     ''' <summary>

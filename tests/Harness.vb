@@ -14,6 +14,7 @@ Public Module Harness
     Private _host As Form
     Private ReadOnly _ready As New ManualResetEvent(False)
     Private _started As Boolean
+    Private _stuck As ManualResetEvent
 
     ''' <summary>Dialogs seen by the watcher during the last <see cref="Ui"/> call: caption and texts.</summary>
     Public ReadOnly Property Seen As New List(Of String)
@@ -47,6 +48,7 @@ Public Module Harness
     ''' <see cref="Seen"/> and handed to answer, which closes it (default: its first button, else Close).
     ''' </summary>
     Public Sub Ui(action As Action, Optional answer As Func(Of Form, Boolean) = Nothing)
+        If _stuck IsNot Nothing AndAlso Not _stuck.WaitOne(0) Then Throw New TimeoutException("the UI thread is still busy with an earlier test")
         Dim err As Exception = Nothing
         Dim done As New ManualResetEvent(False)
         _host.BeginInvoke(Sub()
@@ -71,7 +73,10 @@ Public Module Harness
                                   done.Set()
                               End Try
                           End Sub)
-        If Not done.WaitOne(120000) Then Throw New TimeoutException()
+        If Not done.WaitOne(120000) Then
+            _stuck = done
+            Throw New TimeoutException()
+        End If
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 

@@ -290,7 +290,7 @@ Namespace Global.DevComponents.DotNetBar.Controls
         Private _cbStyle As eCheckBoxStyle = eCheckBoxStyle.CheckBox
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle
-        Public Property CheckValue As Object = "Y"
+        Public Property CheckValue As Object
         Public Property Style As eDotNetBarStyle
 
         Public Property CheckBoxStyle As eCheckBoxStyle

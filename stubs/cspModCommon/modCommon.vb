@@ -821,7 +821,7 @@ Namespace Global.cspModCommon
             Return False
         End Function
 
-        ''' <summary>typeName 의 컨트롤을 만들어 parent 에 넣고 돌려준다.</summary>
+        ''' <summary>typeName 의 컨트롤을 만들어 parent 에 넣고 돌려준다. 새 컨트롤은 parent 의 마지막 컨트롤 오른쪽에 놓인다.</summary>
         Public Function AddControl(ByVal parent As Object, ByVal typeName As String) As Control
             Dim t As Type = Type.GetType(typeName)
             If t Is Nothing Then t = GetType(Control).Assembly.GetType(typeName)
@@ -833,7 +833,9 @@ Namespace Global.cspModCommon
             End If
             If t Is Nothing Then Throw New ArgumentException("컨트롤 형식을 찾을 수 없습니다: " & typeName)
             Dim c As Control = CType(Activator.CreateInstance(t), Control)
-            CType(parent, Control).Controls.Add(c)
+            Dim siblings As Control.ControlCollection = CType(parent, Control).Controls
+            If siblings.Count > 0 Then c.Left = siblings(siblings.Count - 1).Right
+            siblings.Add(c)
             Return c
         End Function
 #End Region
