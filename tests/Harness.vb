@@ -75,7 +75,8 @@ Public Module Harness
                           End Sub)
         If Not done.WaitOne(120000) Then
             _stuck = done
-            Throw New TimeoutException()
+            Dim open = String.Join("; ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & " '" & f.Text & "'"))
+            Throw New TimeoutException("the UI thread did not answer; open windows: " & open)
         End If
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
