@@ -15,6 +15,7 @@ Public Module Harness
     Private ReadOnly _ready As New ManualResetEvent(False)
     Private _started As Boolean
     Private _stuck As ManualResetEvent
+    Private _stuckWhy As String
 
     ''' <summary>Dialogs seen by the watcher during the last <see cref="Ui"/> call: caption and texts.</summary>
     Public ReadOnly Property Seen As New List(Of String)
@@ -48,7 +49,7 @@ Public Module Harness
     ''' <see cref="Seen"/> and handed to answer, which closes it (default: its first button, else Close).
     ''' </summary>
     Public Sub Ui(action As Action, Optional answer As Func(Of Form, Boolean) = Nothing)
-        If _stuck IsNot Nothing AndAlso Not _stuck.WaitOne(0) Then Throw New TimeoutException("the UI thread is still busy with an earlier test")
+        If _stuck IsNot Nothing AndAlso Not _stuck.WaitOne(0) Then Throw New TimeoutException("the UI thread is still busy with an earlier test: " & _stuckWhy)
         Dim err As Exception = Nothing
         Dim done As New ManualResetEvent(False)
         _host.BeginInvoke(Sub()
@@ -76,7 +77,8 @@ Public Module Harness
         If Not done.WaitOne(120000) Then
             _stuck = done
             Dim open = String.Join("; ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & " '" & f.Text & "'"))
-            Throw New TimeoutException("the UI thread did not answer; open windows: " & open)
+            _stuckWhy = "open windows: " & open
+            Throw New TimeoutException("the UI thread did not answer; " & _stuckWhy)
         End If
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub

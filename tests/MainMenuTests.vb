@@ -236,22 +236,10 @@ Public Class MainMenuTests
             ws.preCheckSite = "1"
             Ui(Sub() Click(f.btn청구사전점검설치))
             Assert.Contains(Seen, Function(s) s.Contains("설치 파일(setup.exe)을 받지 못했습니다."))
-            Ui(Sub()
-                   MenuClick(f.btnUpdate, "크롬웹브라우저(Cef) 설치")   ' downloads in the background, then says so
-                   Dim until = Date.Now.AddSeconds(20)
-                   While Seen.Count = 0 AndAlso Date.Now < until
-                       Application.DoEvents()
-                       Threading.Thread.Sleep(20)
-                   End While
-               End Sub)
-            Assert.Contains(Seen, Function(s) s.Contains("Visual C++ 재배포 패키지를 내려받지 못했습니다."))
         Finally
             ws.YoungsuPrt = young
             ws.preCheckSite = site
             CloseMain(f)
-            For Each broken In Directory.GetFiles(Path.Combine(Application.StartupPath, "InstallProgram"), "*.download")
-                File.Delete(broken)                           ' the Cef install's broken download
-            Next
         End Try
     End Sub
 

@@ -12,4 +12,16 @@ if [ -z "${DISPLAY:-}" ]; then
     sleep 1
 fi
 export MONO_IOMAP=all
-cd tests/bin/Debug && mono xunit.console.exe telteDex.Tests.dll -noappdomain -parallel none
+cd tests/bin/Debug || exit 1
+# Each test class runs in a process of its own, as the program does: one UI thread, one set of open windows.
+total=0; failed=0; skipped=0
+for class in $(grep -ho '^Public Class [A-Za-z]*Tests' ../../*.vb | cut -d' ' -f3); do
+    timeout 900 mono xunit.console.exe telteDex.Tests.dll -noappdomain -parallel none -class "telteDex.Tests.$class" 2>&1 | tee /tmp/telteDex-$class.log
+    line=$(grep -E 'Total: [0-9]+' /tmp/telteDex-$class.log | tail -1)
+    t=$(echo "$line" | sed -nE 's/.*Total: ([0-9]+).*/\1/p'); f=$(echo "$line" | sed -nE 's/.*Failed: ([0-9]+).*/\1/p')
+    e=$(echo "$line" | sed -nE 's/.*Errors: ([0-9]+).*/\1/p'); s=$(echo "$line" | sed -nE 's/.*Skipped: ([0-9]+).*/\1/p')
+    if [ -z "$t" ]; then failed=$((failed + 1)); continue; fi
+    total=$((total + t)); failed=$((failed + f + e)); skipped=$((skipped + s))
+done
+echo "All classes  Total: $total, Errors: 0, Failed: $failed, Skipped: $skipped"
+[ "$failed" = 0 ]
