@@ -1,7 +1,6 @@
 Imports System.Globalization
 Imports cspModCommon
 Imports ConvenientLib.Common.Utils
-Imports MySql.Data.MySqlClient
 
 ''' <summary>
 '''  A/S 계약 확인 (modMain.FirstLoad)
@@ -44,26 +43,10 @@ Public Class ClickAS
 
     ' 계약 행이 없으면 Nothing
     Private Function AsEndYmdRead(ByVal yoyangkiho As String) As String
-        Dim IniFile As String = BasePath & "\SuClient.ini"
-        Dim port As UInteger = CUInt(Val(IniFile_Read(IniFile, "CPM", "Port")))
-        If port = 0 Then port = 3306
-        Dim csb As New MySqlConnectionStringBuilder With {
-            .Server = IniFile_Read(IniFile, "CPM", "Server"),
-            .Port = port,
-            .UserID = IniFile_Read(IniFile, "CPM", "User"),
-            .Password = IniFile_Read(IniFile, "CPM", "Password"),
-            .Database = IniFile_Read(IniFile, "CPM", "Database"),
-            .CharacterSet = "utf8mb4"
-        }
-
-        Using conn As New MySqlConnection(csb.ConnectionString)
-            conn.Open()
-            Using cmd As New MySqlCommand("SELECT cs_asymd FROM cs WHERE cs_gubun = '001' AND cs_code = @cs_code", conn)
-                cmd.Parameters.AddWithValue("@cs_code", yoyangkiho)
-                Dim value As Object = cmd.ExecuteScalar()
-                If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
-                Return CStr(value)
-            End Using
+        Using cpmServer As New CsMariaServer("cpm")
+            Dim dTab As DataTable = cpmServer.GetDataTable("SELECT cs_asymd FROM cs WHERE cs_gubun = '001' AND cs_code = @cs_code", New With {.cs_code = yoyangkiho})
+            If dTab.Rows.Count = 0 OrElse IsDBNull(dTab.Rows(0).Item("cs_asymd")) Then Return Nothing
+            Return CStr(dTab.Rows(0).Item("cs_asymd"))
         End Using
     End Function
 

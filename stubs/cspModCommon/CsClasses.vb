@@ -77,7 +77,7 @@ Namespace Global.cspModCommon
             Return GetDataTable(sql, Nothing)
         End Function
 
-        Friend Function GetDataTable(ByVal sql As String, ByVal param As Object) As DataTable
+        Public Function GetDataTable(ByVal sql As String, ByVal param As Object) As DataTable
             Return modCommon.QueryTable(_con, sql, param, _con.Database)
         End Function
 
