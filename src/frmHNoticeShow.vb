@@ -19,6 +19,8 @@ Public Class frmHNoticeShow
         If Trim(nhR.noticeFile) <> "" AndAlso File.Exists(nhR.noticeFile) Then
             Try
                 txtNotice.LoadFile(nhR.noticeFile, RichTextBoxStreamType.RichText)
+                ' Text that differs from the plain copy (Korean lost by the rich text reader) shows the plain copy.
+                If Replace(txtNotice.Text, vbCr, "").Trim() <> Replace(nhR.Notice, vbCr, "").Trim() Then txtNotice.Text = nhR.Notice
             Catch ex As Exception
                 txtNotice.Text = nhR.Notice
             End Try

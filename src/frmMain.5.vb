@@ -56,6 +56,8 @@ Partial Public Class frmMain
                         ' Rich text in 공지 takes precedence over the plain 내용 text.
                         If Trim(sNotxe) <> "" Then
                             .txtNotice.Rtf = sNotxe
+                            ' Text that differs from the plain 내용 (Korean lost by the rich text reader) shows 내용.
+                            If Replace(.txtNotice.Text, vbCr, "").Trim() <> Replace(sText, vbCr, "").Trim() Then .txtNotice.Text = sText
                         Else
                             .txtNotice.Text = sText
                         End If

@@ -97,6 +97,8 @@ Public Class frmNoticeAdd
                 If File.Exists(nhR.noticeFile) Then
                     Try
                         rtxtNotice.LoadFile(nhR.noticeFile, RichTextBoxStreamType.RichText)
+                        ' Text that differs from the plain copy (Korean lost by the rich text reader) loads the plain copy.
+                        If Replace(rtxtNotice.Text, vbCr, "").Trim() <> Replace(nhR.Notice, vbCr, "").Trim() Then rtxtNotice.Text = nhR.Notice
                     Catch ex As Exception
                         rtxtNotice.Text = nhR.Notice
                     End Try

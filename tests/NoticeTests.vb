@@ -66,6 +66,12 @@ Public Class NoticeTests
         End Using
     End Function
 
+    ''' <summary>Rich text as Windows writes Korean: code-page-949 bytes (\'c7\'cf).</summary>
+    Private Shared Function Cp949Rtf(s As String) As String
+        Dim body = String.Concat(Text.Encoding.GetEncoding(949).GetBytes(s).Select(Function(b) If(b < 128, ChrW(b).ToString(), "\'" & b.ToString("x2"))))
+        Return "{\rtf1\ansi\ansicpg949\deff0{\fonttbl{\f0\fcharset129 Gulim;}}\f0 " & body & "\par}"
+    End Function
+
     Private Shared Function UnGz(b As Byte()) As String
         Using z As New IO.Compression.GZipStream(New MemoryStream(b), IO.Compression.CompressionMode.Decompress), r As New StreamReader(z)
             Return r.ReadToEnd()
@@ -95,7 +101,8 @@ Public Class NoticeTests
     <Fact>
     Public Sub ProgramNotice_ShowsInTheListOpensOnDoubleClickAndPrints_ACafeNoticeGoesToTheBrowser()
         Harness.Start()
-        Scalar("INSERT IGNORE INTO nt (nt_ymd, nt_time, nt_title, nt_neyong, nt_index) VALUES ('20260101', 'T2-0001', 'T2 공지 제목', 'T2 공지 본문입니다.', '0')")
+        ' The rich text copy holds the Korean as Windows writes it; the plain 내용 copy is shown when the reader loses it.
+        Scalar("INSERT IGNORE INTO nt (nt_ymd, nt_time, nt_title, nt_neyong, nt_notice, nt_index) VALUES ('20260101', 'T2-0001', 'T2 공지 제목', 'T2 공지 본문입니다.', '" & Cp949Rtf("T2 공지 본문입니다.").Replace("\", "\\").Replace("'", "''") & "', '0')")
         Scalar("INSERT IGNORE INTO nt (nt_ymd, nt_time, nt_title, nt_index, nt_etc3) VALUES ('20260101', 'T2-0002', 'T2 카페 공지', '0', 'https://cafe.example/t2/1')")
         Dim bin = Path.Combine(Path.GetTempPath(), "t2-browser"), urls = Path.Combine(bin, "urls.txt")
         Dim oldPath = Environment.GetEnvironmentVariable("PATH")
@@ -144,9 +151,9 @@ Public Class NoticeTests
     Public Sub HospitalNotice_OpensOnDoubleClickWithItsRtfBody_PrintsAndSavesItsAttachment()
         Harness.Start()
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "temp"))   ' as FirstLoad leaves it
-        ' The stored RTF body (compressed, nh_etc1 = 1) is shown rather than the plain nh_notice text.
+        ' The stored RTF body (compressed, nh_etc1 = 1) holds its Korean as Windows writes it; the plain nh_notice copy is shown when the reader loses it.
         Scalar("INSERT INTO noticehosp (nh_ymd, nh_date, nh_title, nh_notice, nh_noticeimage, nh_etc1, nh_file1, nh_extension1, nh_blob1) VALUES " &
-               "('20260102', '20260102090000', 'T2 병원공지', 'T2 plain text', " & Gz("{\rtf1\ansi{\fonttbl\f0\fswiss Arial;}\f0\pard T2 hospital body {\b bold}\par}") &
+               "('20260102', '20260102090000', 'T2 병원공지', 'T2 병원 본문 hospital body', " & Gz(Cp949Rtf("T2 병원 본문 hospital body")) &
                ", '1', 'T2첨부.txt', '.txt', " & Gz("T2 attachment") & ")")
         Dim auto = CLng(Scalar("SELECT MAX(nh_auto) FROM noticehosp WHERE nh_title = 'T2 병원공지'"))
         Dim saved = Path.Combine(Path.GetTempPath(), "t2-attach-" & auto & ".txt")
@@ -167,10 +174,10 @@ Public Class NoticeTests
                                  End Sub)
                    Return True
                End Function)
-            Assert.Equal("2026-01-02|T2 병원공지|T2 hospital body bold|T2첨부.txt", shown)
+            Assert.Equal("2026-01-02|T2 병원공지|T2 병원 본문 hospital body|T2첨부.txt", shown)
             Dim printed = TakePrinted(t0)
             Assert.Contains("T2 병원공지", printed)
-            Assert.Contains("T2 hospital body bold", printed)
+            Assert.Contains("T2 병원 본문 hospital body", printed)
             Assert.Equal("T2 attachment", File.ReadAllText(saved))
             Assert.Contains(Seen, Function(x) x.Contains("저장되었습니다."))
         Finally
@@ -215,56 +222,73 @@ Public Class NoticeTests
     End Sub
 
     <Fact>
-    Public Sub NoticeAdd_SavesARtfNoticeWithAttachment_EditsItOnDoubleClick_AndDeletesIt()
+    Public Sub NoticeAdd_SavesAKoreanRtfNoticeWithAttachment_ShowsAndEditsItOnDoubleClick_AndDeletesIt()
         Harness.Start()
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "temp"))   ' as FirstLoad leaves it
         Dim attach = Path.Combine(Path.GetTempPath(), "t2-add-첨부.txt")
         File.WriteAllText(attach, "T2 add attachment")
         Dim main As telteDex.frmMain = Nothing
         Dim failure As Exception = Nothing
-        Dim auto = 0L, saved = "", loaded = "", edited = "", deleted = -1L
+        Dim auto = 0L, saved = "", loaded = "", edited = "", shown = "", deleted = -1L
         Dim blob = Function(col As String) UnGz(CType(Scalar("SELECT " & col & " FROM noticehosp WHERE nh_auto = " & auto), Byte()))
+        ' Opens the notice editor from frmMain, does the work in it and closes it; file dialogs and Yes/No questions are answered.
+        Dim inEditor = Sub(work As Action(Of telteDex.frmNoticeAdd))
+                           Ui(Sub() main.btnAddHNotice.PerformClick(),
+                              Function(f)
+                                  Dim add = TryCast(f, telteDex.frmNoticeAdd)
+                                  If add Is Nothing Then
+                                      If f.Text.StartsWith("첨부파일") Then Return ChooseFile(f, attach)
+                                      Dim yes = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                      If yes Is Nothing Then Return False
+                                      f.BeginInvoke(Sub() yes.PerformClick())
+                                      Return True
+                                  End If
+                                  f.BeginInvoke(Sub()
+                                                    Try
+                                                        work(add)
+                                                    Catch ex As Exception
+                                                        failure = ex
+                                                    End Try
+                                                    f.Close()
+                                                End Sub)
+                                  Return True
+                              End Function)
+                           If failure IsNot Nothing Then Throw failure
+                       End Sub
         Try
             main = OpenMain()
-            Ui(Sub() main.btnAddHNotice.PerformClick(),
+            ' The body is typed with Korean in it (하나 본문), which Mono's rich text writer stores as \'D558.
+            inEditor(Sub(add)
+                         add.txtTitle.Text = "T2 '등록' 공지"
+                         add.rtxtNotice.Rtf = "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\f0 T2 \u-10920?\u-20328? \u-17160?\u-17608? add body {\b bold}\par}"
+                         add.btnFile1.PerformClick()
+                         add.cmdSave.PerformClick()
+                         auto = CLng(Scalar("SELECT IFNULL(MAX(nh_auto), 0) FROM noticehosp WHERE nh_title = 'T2 ''등록'' 공지'"))
+                         saved = CStr(Scalar("SELECT CONCAT(TRIM(TRAILING '\n' FROM nh_notice), '|', nh_etc1, '|', nh_file1) FROM noticehosp WHERE nh_auto = " & auto)) &
+                                 "|" & (blob("nh_noticeimage") Like "*add body*\b bold*") & "|" & blob("nh_blob1")
+                         DoubleClickRow(add.sprList, RowOf(add.sprList, 4, auto.ToString()))
+                         loaded = add.txtTitle.Text & "|" & add.rtxtNotice.Text.Trim() & "|" & add.txtFile1.Text
+                         add.txtTitle.Text = "T2 고친 공지"
+                         add.cmdSave.PerformClick()
+                         edited = CStr(Scalar("SELECT CONCAT(COUNT(*), '|', MAX(nh_title), '|', MAX(TRIM(TRAILING '\n' FROM nh_notice)), '|', MAX(nh_file1)) FROM noticehosp WHERE nh_auto = " & auto)) & "|" & blob("nh_blob1")
+                     End Sub)
+            Ui(Sub() DoubleClickRow(main.sprHNotice, RowOf(main.sprHNotice, 4, auto.ToString())),
                Function(f)
-                   Dim add = TryCast(f, telteDex.frmNoticeAdd)
-                   If add Is Nothing Then
-                       If f.Text.StartsWith("첨부파일") Then Return ChooseFile(f, attach)
-                       Dim yes = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                       If yes Is Nothing Then Return False
-                       f.BeginInvoke(Sub() yes.PerformClick())
-                       Return True
-                   End If
-                   f.BeginInvoke(Sub()
-                                     Try
-                                         add.txtTitle.Text = "T2 '등록' 공지"
-                                         add.rtxtNotice.Rtf = "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\f0 T2 add body {\b bold}\par}"
-                                         add.btnFile1.PerformClick()
-                                         add.cmdSave.PerformClick()
-                                         auto = CLng(Scalar("SELECT IFNULL(MAX(nh_auto), 0) FROM noticehosp WHERE nh_title = 'T2 ''등록'' 공지'"))
-                                         saved = CStr(Scalar("SELECT CONCAT(TRIM(TRAILING '\n' FROM nh_notice), '|', nh_etc1, '|', nh_file1) FROM noticehosp WHERE nh_auto = " & auto)) &
-                                                 "|" & (blob("nh_noticeimage") Like "*T2 add body*\b bold*") & "|" & blob("nh_blob1")
-                                         Dim row = RowOf(add.sprList, 4, auto.ToString())
-                                         DoubleClickRow(add.sprList, row)
-                                         loaded = add.txtTitle.Text & "|" & add.rtxtNotice.Text.Trim() & "|" & add.txtFile1.Text
-                                         add.txtTitle.Text = "T2 고친 공지"
-                                         add.cmdSave.PerformClick()
-                                         edited = CStr(Scalar("SELECT CONCAT(COUNT(*), '|', MAX(nh_title), '|', MAX(nh_file1)) FROM noticehosp WHERE nh_auto = " & auto)) & "|" & blob("nh_blob1")
-                                         DoubleClickRow(add.sprList, row)
-                                         add.cmdDel.PerformClick()
-                                         deleted = CLng(Scalar("SELECT COUNT(*) FROM noticehosp WHERE nh_auto = " & auto))
-                                     Catch ex As Exception
-                                         failure = ex
-                                     End Try
-                                     f.Close()
-                                 End Sub)
+                   Dim hs = TryCast(f, telteDex.frmHNoticeShow)
+                   If hs Is Nothing Then Return False
+                   shown = hs.lblTitle.Text & "|" & hs.txtNotice.Text.Trim()
+                   f.BeginInvoke(Sub() f.Close())
                    Return True
                End Function)
-            If failure IsNot Nothing Then Throw failure
-            Assert.Equal("T2 add body bold|1|t2-add-첨부.txt|True|T2 add attachment", saved)
-            Assert.Equal("T2 '등록' 공지|T2 add body bold|t2-add-첨부.txt", loaded)
-            Assert.Equal("1|T2 고친 공지|t2-add-첨부.txt|T2 add attachment", edited)
+            inEditor(Sub(add)
+                         DoubleClickRow(add.sprList, RowOf(add.sprList, 4, auto.ToString()))
+                         add.cmdDel.PerformClick()
+                         deleted = CLng(Scalar("SELECT COUNT(*) FROM noticehosp WHERE nh_auto = " & auto))
+                     End Sub)
+            Assert.Equal("T2 하나 본문 add body bold|1|t2-add-첨부.txt|True|T2 add attachment", saved)
+            Assert.Equal("T2 '등록' 공지|T2 하나 본문 add body bold|t2-add-첨부.txt", loaded)
+            Assert.Equal("1|T2 고친 공지|T2 하나 본문 add body bold|t2-add-첨부.txt|T2 add attachment", edited)
+            Assert.Equal("T2 고친 공지|T2 하나 본문 add body bold", shown)
             Assert.Equal(0L, deleted)
             Assert.Contains(Seen, Function(x) x.Contains("삭제가 완료되었습니다."))
         Finally
