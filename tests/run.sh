@@ -8,8 +8,9 @@ dotnet build stubs/suite/suite.proj -nologo -v q -p:SuiteOutDir="$PWD/tests/bin/
 bash src/db/setup-db.sh || exit 1
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:77
-    pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
-    sleep 1
+    pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -noreset -screen 0 1280x1024x24 >/dev/null 2>&1 &)
+    for i in $(seq 30); do [ -S /tmp/.X11-unix/X77 ] && break; sleep 1; done
+    [ -S /tmp/.X11-unix/X77 ] || { echo "Xvfb :77 takes no connections after 30 s" >&2; exit 1; }
 fi
 export MONO_IOMAP=all
 cd tests/bin/Debug || exit 1
