@@ -117,10 +117,34 @@ Public Module Harness
         Return r
     End Function
 
-    Public Sub CloseOthers()
+    ''' <summary>Opens frmMain as ProgramRun does (shown, loaded).</summary>
+    Public Function OpenMain() As telteDex.frmMain
+        Start()
+        Dim f As telteDex.frmMain = Nothing
+        Ui(Sub()
+               f = New telteDex.frmMain()
+               f.Show()
+           End Sub)
+        Pump(300)
+        Return f
+    End Function
+
+    ''' <summary>Closes all windows; frmMain's FormClosed (Application.Exit) is unhooked first so the tests' UI loop goes on.</summary>
+    Public Sub CloseMain(main As telteDex.frmMain)
+        If main IsNot Nothing Then
+            Ui(Sub()
+                   Dim m = GetType(telteDex.frmMain).GetMethod("frmMain_FormClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   RemoveHandler main.FormClosed, DirectCast([Delegate].CreateDelegate(GetType(FormClosedEventHandler), main, m), FormClosedEventHandler)
+               End Sub)
+        End If
+        CloseOthers()
+    End Sub
+
+    ''' <summary>Closes all windows but the host and keep.</summary>
+    Public Sub CloseOthers(Optional keep As Form = Nothing)
         Ui(Sub()
                For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                   If f IsNot _host Then f.Close()
+                   If f IsNot _host AndAlso f IsNot keep Then f.Close()
                Next
            End Sub)
     End Sub

@@ -9,35 +9,10 @@ Public Class MainMenuTests
 
     ''' <summary>Opens frmMain as the program does and closes the pop-ups its Load opens (PDS, add-on service).</summary>
     Private Shared Function OpenMain() As telteDex.frmMain
-        Harness.Start()
-        Dim f As telteDex.frmMain = Nothing
-        Ui(Sub()
-               f = New telteDex.frmMain()
-               f.Show()
-           End Sub)
-        Pump(300)
-        CloseAllBut(f)
+        Dim f = Harness.OpenMain()
+        CloseOthers(f)
         Return f
     End Function
-
-    Private Shared Sub CloseAllBut(f As Form)
-        Ui(Sub()
-               ' OpenForms(0) is the tests' host window.
-               For Each o In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot f AndAlso x IsNot Application.OpenForms(0)).ToList()
-                   o.Close()
-               Next
-           End Sub)
-    End Sub
-
-    ''' <summary>frmMain's FormClosed ends the application (Application.Exit), which would end the tests' UI loop: unhook it first.</summary>
-    Private Shared Sub CloseMain(f As telteDex.frmMain)
-        Ui(Sub()
-               Dim m = GetType(telteDex.frmMain).GetMethod("frmMain_FormClosed", BindingFlags.NonPublic Or BindingFlags.Instance)
-               RemoveHandler f.FormClosed, DirectCast([Delegate].CreateDelegate(GetType(FormClosedEventHandler), f, m), FormClosedEventHandler)
-               f.Close()
-           End Sub)
-        CloseAllBut(Nothing)
-    End Sub
 
     ''' <summary>A click on a tile or menu item, as its panel or menu raises it.</summary>
     Private Shared Sub Click(item As BaseItem)
@@ -137,7 +112,7 @@ Public Class MainMenuTests
             Dim w = OpenWindows("JupsuStart")
             Assert.Single(w)
             Assert.Contains(Texts(w(0)), Function(t) t.Contains("사용자 ADMINISTRATOR (관리자)"))
-            CloseAllBut(f)
+            CloseOthers(f)
 
             ' A user without authnew rights sees no program tile; a granted one sees that tile alone.
             Dim other = admin

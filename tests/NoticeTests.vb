@@ -11,27 +11,6 @@ Public Class NoticeTests
         Scalar("DELETE FROM noticehosp WHERE nh_title LIKE 'T2%'")
     End Sub
 
-    ''' <summary>Opens frmMain as the user sees it after the log-in.</summary>
-    Private Shared Function OpenMain() As telteDex.frmMain
-        Dim main As telteDex.frmMain = Nothing
-        Ui(Sub()
-               main = New telteDex.frmMain
-               main.Show()
-           End Sub)
-        Return main
-    End Function
-
-    ''' <summary>Closes all windows; frmMain's FormClosed (Application.Exit) is unhooked first so the tests' UI loop goes on.</summary>
-    Private Shared Sub CloseMain(main As telteDex.frmMain)
-        If main IsNot Nothing Then
-            Ui(Sub()
-                   Dim m = GetType(telteDex.frmMain).GetMethod("frmMain_FormClosed", BindingFlags.NonPublic Or BindingFlags.Instance)
-                   RemoveHandler main.FormClosed, DirectCast([Delegate].CreateDelegate(GetType(FormClosedEventHandler), main, m), FormClosedEventHandler)
-               End Sub)
-        End If
-        CloseOthers()
-    End Sub
-
     ''' <summary>A user's double click on a row of a grid.</summary>
     Private Shared Sub DoubleClickRow(spr As FpSpread, row As Integer)
         Dim args = Activator.CreateInstance(GetType(CellClickEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing,

@@ -14,17 +14,6 @@ Public Class SettingsTests
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static
     Private Shared ReadOnly Cp949 As Encoding = Encoding.GetEncoding(949)
 
-    Private Shared Function OpenMain() As telteDex.frmMain
-        Harness.Start()
-        Dim f As telteDex.frmMain = Nothing
-        Ui(Sub()
-               f = New telteDex.frmMain()
-               f.Show()
-           End Sub)
-        Pump(300)
-        Return f
-    End Function
-
     ''' <summary>frmMain's FormClosed ends the application: close what it opened and hide it.</summary>
     Private Shared Sub CloseMain(f As telteDex.frmMain)
         Ui(Sub()
