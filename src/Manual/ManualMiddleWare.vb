@@ -148,7 +148,7 @@ Public Class ManualMiddleWare
                     AddHandler form.KeyUp, AddressOf ManualCall_FormKeyUp
 
                     ' Dropping closed forms keeps the list from holding them.
-                    AddHandler form.FormClosing, Sub(s, ev)
+                    AddHandler form.FormClosed, Sub(s, ev)
                                                      Me.Forms.Remove(s)
                                                  End Sub
                     ' With control topics present, KeyPreview stays off. F1 in a listed control
