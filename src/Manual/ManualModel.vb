@@ -61,6 +61,7 @@ Public Class ManualColllection
     Public Function TryGetControlManual(control As Control, ByRef contModel As ControlModel) As Boolean
         Dim manModel As ManualModel = Nothing
         If Not Me.TryGetManual(control.TopLevelControl, manModel) Then Return False
+        If manModel.ControlModels Is Nothing Then Return False
 
         ' Control names also match ignoring case, and the first match wins.
         Dim contModelFind = manModel.ControlModels.ToList().FindAll(Function(x) x.ControlName.ToLower() = control.Name?.ToLower())
