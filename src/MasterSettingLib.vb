@@ -14,7 +14,7 @@ Public Module MasterSettingLib
         ListLoad_Spread_FromList(sv, list)
     End Sub
     Public Sub SpreadClear(sv As FarPoint.Win.Spread.SheetView)
-        sv.ClearRange(0, 0, sv.RowCount - 1, 1, True)
+        sv.ClearRange(0, 0, sv.RowCount, 1, True)
     End Sub
     Public Sub CheckBoxSaveFunc(myCheckbox As DevComponents.DotNetBar.Controls.CheckBoxX, Code As String, Myung As String)
         If myCheckbox.Checked Then
