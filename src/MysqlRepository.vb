@@ -62,14 +62,24 @@ REVOKE ALL ON cs2002.emtech FROM 'pacs'@'%';
 REVOKE ALL ON cs2002.emtechreport FROM 'pacs'@'%';
 REVOKE ALL ON cs2002.report_inviz FROM 'pacs'@'%';
 REVOKE ALL ON cs2002.order_table FROM 'pacs'@'%';
-REVOKE ALL ON cs2002.optic_input FROM 'pacs'@'%';"
+REVOKE ALL ON cs2002.optic_input FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.hrpersontable2 FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.zhrt0010 FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.khealth_report FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.tb_hie_queue FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.tb_hie_up_table FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.tb_hie_fetch FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.optic_work FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.optometry FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.optometrylog FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.input FROM 'pacs'@'%';
+REVOKE ALL ON cs2002.inputlog FROM 'pacs'@'%';"
         Call modCommon.My_EXECUTE(modCommon.myCon, mySql, "mysql")
     End Sub
 
     Public Shared Sub GrantToPacsTables()
-        ' This list has more tables than RevokeAllFromPacsTables revokes (for example
-        ' hrpersontable2, optic_work, input), so a table-level revoke leaves those grants in
-        ' place.
+        ' RevokeAllFromPacsTables revokes each table in this list, so keep the two lists
+        ' in step.
         Dim tables = New List(Of String) From {"resordertab", "resresulttab", "orderqueue", "reportqueue", "mwl", "reportwl", "queuerecord", "pacs_report", "pacs", "study", "t_hl_exam", "t_hl_report", "rayinterface", "histab", "hisreadingtab", "zettapacs", "zettapacsreport", "emtech", "emtechreport", "report_inviz", "order_table", "hrpersontable2", "zhrt0010", "khealth_report", "tb_hie_queue", "tb_hie_up_table", "tb_hie_fetch", "optic_input", "optic_work", "optometry", "optometrylog", "input", "inputlog"}
 
         Dim mySqls = New List(Of String)
