@@ -51,7 +51,7 @@ Friend Class TableInsert
 
 
         '#HL7DB
-        If MySqlUserExists("b2n") = False Then
+        If MysqlRepository.ExistGrantInDb("b2n", "b2n") = False Then
             SQL =
                 "
   GRANT Select ON b2n.* TO 'b2n'@'%' IDENTIFIED BY 'b2n';"
