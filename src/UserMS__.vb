@@ -313,8 +313,8 @@ Public Class UserMS병동
 
                 If ii > 0 Then
 
-                    .RemoveRows(0, ii)
-                    .AddRows(0, ii)
+                    .RowCount = 0
+                    .RowCount = ii
 
                     For Each iRec In BaseListR.병동.처방순서.OrderBy(Function(s) s.Value.Index)
                         dAction.Invoke(iRec.Value.Gubun, iRec.Key)
