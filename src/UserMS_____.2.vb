@@ -149,8 +149,8 @@ Public Class UserMS_음성호출
         Dim Computer_num As String
         Dim Myung As String
         With sprVoiceCall.ActiveSheet
-            ' Delete acts on the active row, which is not necessarily the row under the
-            ' right-click.
+            ' Delete acts on the active row, which the right-click sets to the clicked
+            ' row.
             Computer_num = CStr(.Cells(.ActiveRowIndex, .Columns("설정컴퓨터").Index).Value)
             Myung = CStr(.Cells(.ActiveRowIndex, .Columns("진료실").Index).Value)
         End With
@@ -167,7 +167,7 @@ Public Class UserMS_음성호출
             If e.Button = MouseButtons.Right Then
                 ' With no rows there is no active row, so the menu and its delete are not offered.
                 If .RowCount = 0 Then Exit Sub
-                .SetActiveCell(.ActiveRowIndex, .ActiveColumnIndex)
+                If Not e.ColumnHeader Then .SetActiveCell(e.Row, e.Column)
                 ContextMenuStrip1.Show(Cursor.Position)
             End If
         End With
