@@ -44,8 +44,8 @@ Public Class 의료급여자격확인설치
     Public Sub AutoInstall()
         If Trim(WSREC.Setup159) <> "" AndAlso
             Trim(WSREC.Setup160) <> "" AndAlso
-            Not _fi.Exists AndAlso
-            _fi.LastWriteTime <> #8/17/2022 10:46:26 PM# Then
+            (Not _fi.Exists OrElse
+            _fi.LastWriteTime <> #8/17/2022 10:46:26 PM#) Then
             Install()
         End If
     End Sub
