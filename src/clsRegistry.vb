@@ -63,22 +63,28 @@ Public Class clsRegistry
 
     Private Shared Sub FixBrowserVersion_Internal(root As String, appName As String, ieVer As Integer)
         Dim Key As RegistryKey = Nothing
-        ' A 64-bit OS targets the Wow6432Node view of the key.
-        If Environment.Is64BitOperatingSystem Then
-            Key = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Wow6432Node\\Microsoft\\Internet Explorer\\Main\\FeatureControl\\FEATURE_BROWSER_EMULATION", True)
-        Else
-            Key = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Internet Explorer\\Main\\FeatureControl\\FEATURE_BROWSER_EMULATION", True)
-        End If
-
-        If Key IsNot Nothing Then
-            Dim currentVer As Object = Key.GetValue(appName)
-            ' Skips the write when the stored value already equals ieVer.
-            If IsNumeric(currentVer) AndAlso CInt(currentVer) = ieVer Then
-                Return
+        Try
+            ' A 64-bit OS targets the Wow6432Node view of the key.
+            If Environment.Is64BitOperatingSystem Then
+                Key = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Wow6432Node\\Microsoft\\Internet Explorer\\Main\\FeatureControl\\FEATURE_BROWSER_EMULATION")
+            Else
+                Key = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Microsoft\\Internet Explorer\\Main\\FeatureControl\\FEATURE_BROWSER_EMULATION")
             End If
-        End If
 
-        Key.SetValue(appName, ieVer, RegistryValueKind.DWord)
+            If Key IsNot Nothing Then
+                Dim currentVer As Object = Key.GetValue(appName)
+                ' Skips the write when the stored value already equals ieVer.
+                If IsNumeric(currentVer) AndAlso CInt(currentVer) = ieVer Then
+                    Return
+                End If
+            End If
+
+            Key.SetValue(appName, ieVer, RegistryValueKind.DWord)
+        Finally
+            If Key IsNot Nothing Then
+                Key.Close()
+            End If
+        End Try
     End Sub
 
 End Class
