@@ -80,6 +80,7 @@ Public Class frmHNoticeShow
                                            File.Copy(sharedPath, sfd.FileName, True)
                                        End If
                                    Catch ex As Exception
+                                       MsgBox("저장하지 못했습니다." & vbCrLf & ex.Message)
                                        Return False
                                    End Try
                                    Return True
