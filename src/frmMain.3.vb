@@ -297,7 +297,7 @@ Partial Public Class frmMain
                     ' Subgroup tiles (idx 1) open another level through this method instead of
                     ' launching a program.
                     If m.Idx = "1" Then
-                        newMetroItem = Tile(m.Myung, m.Idx & "," & m.Code & "," & paramSeq & "," & m.GroupSeq & "," & m.DisLogin & "," & m.Etc1 & "0,0,0,0,0,0", Color.FromArgb(255, 155, 0))
+                        newMetroItem = Tile(m.Myung, m.Idx & "," & m.Code & "," & paramSeq & "," & m.GroupSeq & "," & m.DisLogin & "," & m.Etc1 & ",0,0,0,0,0,0", Color.FromArgb(255, 155, 0))
                         AddHandler newMetroItem.Click, AddressOf Create_MtPnlSubItems
                     Else
                         ' The two administrator IDs match in any letter case and get every right.
