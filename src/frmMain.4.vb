@@ -55,7 +55,14 @@ Partial Public Class frmMain
                            End If
                        End Sub
         PnlCtrl.SuspendLayout()
+        Dim oldCtrls(PnlCtrl.Controls.Count - 1) As Control
+        PnlCtrl.Controls.CopyTo(oldCtrls, 0)
         PnlCtrl.Controls.Clear()
+        For Each oldCtrl As Control In oldCtrls
+            Dim oldFont As Font = oldCtrl.Font
+            oldCtrl.Dispose()
+            If oldFont IsNot PnlCtrl.Font Then oldFont.Dispose()
+        Next
         For irow = 0 To UBound(tpMenu)
             If irow > 0 Then LabelAdd(">", "", New Font("돋움", 12))
             LabelAdd(tpMenu(irow).Item1, tpMenu(irow).Item2, New Font("돋움", 12))
