@@ -237,6 +237,7 @@ AND re_dc <> '1' ", Date.Now)
     End Function
 
     Private Sub SettingCheck()
+        Dim cCon As MySqlConnection = Nothing
         Try
             Dim settings As My.MySettings = New My.MySettings()
 
@@ -252,7 +253,7 @@ AND re_dc <> '1' ", Date.Now)
             If WSREC.YakukPrint_InTrue <> "Y" Then Return
             If WSREC.YakukPrint_InForm <> WSREC.HyPrint_InForm Then Return
 
-            Dim cCon As New MySqlConnection
+            cCon = New MySqlConnection
 
             Call Server2Con(cCon)
 
@@ -282,13 +283,16 @@ AND su_computer = @Computer", New With {.YKiho = WKSREC(1).Yoyangno, .Computer =
                 clientSetupSave("0002", "41", yakukType)
             End If
 
-            ' The pool for this connection is cleared so that no idle pooled connection to the
-            ' second server is kept.
-            MySql.Data.MySqlClient.MySqlConnection.ClearPool(cCon)
-            cCon.Dispose()
         Catch
             Return
 
+        Finally
+            ' The pool for this connection is cleared so that no idle pooled connection to the
+            ' second server is kept.
+            If cCon IsNot Nothing Then
+                MySql.Data.MySqlClient.MySqlConnection.ClearPool(cCon)
+                cCon.Dispose()
+            End If
         End Try
 
     End Sub
