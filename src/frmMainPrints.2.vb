@@ -43,7 +43,7 @@ Partial Public Class frmMainPrints
         Sv.AddSpanCell(8, 5, 2, 29)
 
         Call CellSet(Sv.Cells(11, 1), "내        용", 1, 2, New Font("굴림", 9, FontStyle.Bold))
-        Sv.AddSpanCell(10, 1, 1, 29)
+        Sv.AddSpanCell(11, 1, 1, 29)
         Call Print(nt.Neyong)
     End Sub
 
@@ -70,6 +70,7 @@ Partial Public Class frmMainPrints
             ' as pages of 43, 43 and 14.
             If r > mPageSize Then
                 fprint(Me.sprTest, Sv, True)
+                Sv.ClearRange(12, 1, mPageSize - 11, 1, True)
 
                 ' Later pages reuse the same rows and write over them, keeping the header rows 6
                 ' to 9 in place.
