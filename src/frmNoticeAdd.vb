@@ -181,12 +181,14 @@ Public Class frmNoticeAdd
     Private Function noticeSave(Optional upTrue As Boolean = False, Optional tTime As String = "") As Boolean
 
         Dim Auto As Double
+        Dim readFailed As Boolean = False
         Dim lFileToString = Function(FilePath As String) As Byte()
                                 Try
                                     If File.Exists(FilePath) Then
                                         Return CompressByte(FilePath)
                                     End If
                                 Catch
+                                    readFailed = True
                                 End Try
 
                                 Return Nothing
@@ -222,6 +224,7 @@ Public Class frmNoticeAdd
             End If
             .noticeRTF = rtxtNotice.Rtf
 
+            Directory.CreateDirectory(Application.StartupPath & "\temp")
             .noticeFile = Application.StartupPath & "\temp\notice.rtf"
             If File.Exists(.noticeFile) Then
                 File.Delete(.noticeFile)
@@ -232,6 +235,7 @@ Public Class frmNoticeAdd
 
             If TypeOf btnFile1.Tag Is Byte() Then
                 .File1 = txtFile1.Tag
+                .Extension1 = Path.GetExtension(CStr(txtFile1.Tag))
                 .Blob1 = btnFile1.Tag
             Else
                 .filePath1 = Trim(txtFile1.Text)
@@ -241,6 +245,7 @@ Public Class frmNoticeAdd
 
             If TypeOf btnFile2.Tag Is Byte() Then
                 .File2 = txtFile2.Tag
+                .Extension2 = Path.GetExtension(CStr(txtFile2.Tag))
                 .Blob2 = btnFile2.Tag
             Else
                 .filePath2 = Trim(txtFile2.Text)
@@ -250,6 +255,7 @@ Public Class frmNoticeAdd
 
             If TypeOf btnFile3.Tag Is Byte() Then
                 .File3 = txtFile3.Tag
+                .Extension3 = Path.GetExtension(CStr(txtFile3.Tag))
                 .Blob3 = btnFile3.Tag
             Else
                 .filePath3 = Trim(txtFile3.Text)
@@ -260,6 +266,11 @@ Public Class frmNoticeAdd
             .Etc1 = "1"
 
         End With
+
+        If readFailed Then
+            Call Msg("첨부파일을 읽을 수 없습니다.!!", MessageBoxButtons.OK, 1, "")
+            Return False
+        End If
 
         Dim sSql = String.Format("
                 INSERT noticehosp SET
@@ -387,11 +398,12 @@ Public Class frmNoticeAdd
                 If rtxtNotice.SelectionLength > 0 Then
                     Try
                         With OD
-                            .Font = rtxtNotice.Font
+                            .Font = If(rtxtNotice.SelectionFont, rtxtNotice.Font)
                             .Color = rtxtNotice.ForeColor
-                            .ShowDialog()
-                            rtxtNotice.SelectionFont = .Font
-                            rtxtNotice.ForeColor = .Color
+                            If .ShowDialog() = DialogResult.OK Then
+                                rtxtNotice.SelectionFont = .Font
+                                rtxtNotice.ForeColor = .Color
+                            End If
                         End With
                     Catch ex As Exception
                     End Try
