@@ -63,6 +63,8 @@ GROUP BY puc_computername "
                 Sv.Cells(row, Sv.Columns("버전").Index).Value = Ver
                 If intVer < 10040201 Then
                     Sv.Rows(row).ForeColor = Color.Red
+                Else
+                    Sv.Rows(row).ForeColor = Color.Empty
                 End If
             Next
         End If
