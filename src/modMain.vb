@@ -363,7 +363,7 @@ Module modMain
 
                 Dim tFileInfo As New IO.FileInfo(CompareVersion)
 
-                Dim fileVersionCheck As Boolean = Not (FileVersionInfo.GetVersionInfo(CompareVersion).FileVersion = DownVersion)
+                Dim fileVersionCheck As Boolean = Not System.IO.File.Exists(CompareVersion) OrElse Not (FileVersionInfo.GetVersionInfo(CompareVersion).FileVersion = DownVersion)
                 Dim fileTimeCheck As Boolean = Not tFileInfo.LastWriteTime = DownWriteTime
 
                 ':: 파일이 없으면 다운로드
@@ -862,16 +862,19 @@ Module modMain
                                                   Dim fileList = tDirInfo.GetFiles("*.lnk")
                                                   For Each tFiInfo As FileInfo In fileList
                                                       Dim Controller = New ShortcutController(tFiInfo.FullName)
-                                                      Dim TargetPath As String = Controller.TargetPath
-                                                      If TargetPath?.Trim = "" Then Continue For
-                                                      Dim oldFileInfo = New FileInfo(TargetPath)
-                                                      If oldFileInfo.Name?.ToLower = "remoteclient.exe" Then
-                                                          If oldFileInfo.DirectoryName <> Application.StartupPath Then
-                                                              Controller.TargetPath = IO.Path.Combine(Application.StartupPath, "RemoteClient.exe")
-                                                              Controller.Save()
+                                                      Try
+                                                          Dim TargetPath As String = Controller.TargetPath
+                                                          If TargetPath?.Trim = "" Then Continue For
+                                                          Dim oldFileInfo = New FileInfo(TargetPath)
+                                                          If oldFileInfo.Name?.ToLower = "remoteclient.exe" Then
+                                                              If oldFileInfo.DirectoryName <> Application.StartupPath Then
+                                                                  Controller.TargetPath = IO.Path.Combine(Application.StartupPath, "RemoteClient.exe")
+                                                                  Controller.Save()
+                                                              End If
                                                           End If
-                                                      End If
-                                                      Controller.Dispose()
+                                                      Finally
+                                                          Controller.Dispose()
+                                                      End Try
                                                   Next
                                               End Sub
         matchCheck(pubPath)
@@ -882,23 +885,23 @@ Module modMain
     Private Sub ChangeShortCutFiles(ByVal LinkFilename As String, ByVal ShortcutName As String)
         Try
             If LinkFilename.ToLower().EndsWith(".lnk") Then
-                Dim Controller = New ShortcutController(LinkFilename)
-                Dim TargetPath As String = Controller.TargetPath
-                If Path.GetDirectoryName(TargetPath) <> Application.StartupPath Then
-                    Dim Use As Boolean = True
+                Using Controller = New ShortcutController(LinkFilename)
+                    Dim TargetPath As String = Controller.TargetPath
+                    If Path.GetDirectoryName(TargetPath) <> Application.StartupPath Then
+                        Dim Use As Boolean = True
 
-                    If Use = TargetPath.EndsWith("ED834A-9B2C-47CE-A43C-51360758A4C0}\_0A043C66A5849A8C9B70BD.exe") OrElse Use = (UCase(ShortcutName) = "ECLICK.LNK") Then
-                        File.Delete(LinkFilename)
-                        CreateShortcut(Application.StartupPath, "telteDex.exe", ShortcutName, Environment.SpecialFolder.CommonDesktopDirectory)
-                    ElseIf Use = TargetPath.EndsWith("{6AED834A-9B2C-47CE-A43C-51360758A4C0}\_CFB2A29199F734D1B119F8.exe") OrElse Use = (UCase(ShortcutName) = "ECLICK 환경설정.LNK") Then
-                        File.Delete(LinkFilename)
-                        CreateShortcut(Application.StartupPath, "cspSetup.exe", ShortcutName, Environment.SpecialFolder.CommonDesktopDirectory)
-                    ElseIf Use = TargetPath.EndsWith("{6AED834A-9B2C-47CE-A43C-51360758A4C0}\_EFD27E6460F84538DEB931.exe") OrElse Use = (UCase(ShortcutName) = "원격지원요청.EXE.LNK") Then
-                        File.Delete(LinkFilename)
-                        CreateShortcut(Application.StartupPath, "RemoteClient.exe", ShortcutName, Environment.SpecialFolder.CommonDesktopDirectory)
+                        If Use = TargetPath.EndsWith("ED834A-9B2C-47CE-A43C-51360758A4C0}\_0A043C66A5849A8C9B70BD.exe") OrElse Use = (UCase(ShortcutName) = "ECLICK.LNK") Then
+                            File.Delete(LinkFilename)
+                            CreateShortcut(Application.StartupPath, "telteDex.exe", ShortcutName, Environment.SpecialFolder.CommonDesktopDirectory)
+                        ElseIf Use = TargetPath.EndsWith("{6AED834A-9B2C-47CE-A43C-51360758A4C0}\_CFB2A29199F734D1B119F8.exe") OrElse Use = (UCase(ShortcutName) = "ECLICK 환경설정.LNK") Then
+                            File.Delete(LinkFilename)
+                            CreateShortcut(Application.StartupPath, "cspSetup.exe", ShortcutName, Environment.SpecialFolder.CommonDesktopDirectory)
+                        ElseIf Use = TargetPath.EndsWith("{6AED834A-9B2C-47CE-A43C-51360758A4C0}\_EFD27E6460F84538DEB931.exe") OrElse Use = (UCase(ShortcutName) = "원격지원요청.EXE.LNK") Then
+                            File.Delete(LinkFilename)
+                            CreateShortcut(Application.StartupPath, "RemoteClient.exe", ShortcutName, Environment.SpecialFolder.CommonDesktopDirectory)
+                        End If
                     End If
-                End If
-                Controller.Dispose()
+                End Using
             End If
         Catch ex As Exception
         End Try
@@ -988,6 +991,7 @@ Module modMain
                 If CsMsg.Show("업데이트", question, "예", "아니오", Nothing, 0) <> frmMessageBox.CsMessageResult.ButtonA Then
                     GoTo nextStep
                 End If
+                Update_Start(isTabletPC:=isTabletPC)
             Else
                 If isMustOnUpdate Then
                     Msg($"1일 1회 필수적으로 업데이트를 진행합니다.{vbCrLf & vbCrLf}확인을 누르면 업데이트 진행됩니다.!!")
