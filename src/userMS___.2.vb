@@ -93,8 +93,11 @@ Public Class userMS_기타
                 ofd.RestoreDirectory = True
 
                 If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim icon As New Icon(ofd.FileName)
-                    pbIcon.Image = icon.ToBitmap
+                    Using icon As New Icon(ofd.FileName)
+                        Dim oldImage As Image = pbIcon.Image
+                        pbIcon.Image = icon.ToBitmap
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
+                    End Using
                 End If
             End Using
         Catch
