@@ -83,6 +83,7 @@ Public Class NoticeTests
         ' The rich text copy holds the Korean as Windows writes it; the plain 내용 copy is shown when the reader loses it.
         Scalar("INSERT IGNORE INTO nt (nt_ymd, nt_time, nt_title, nt_neyong, nt_notice, nt_index) VALUES ('20260101', 'T2-0001', 'T2 공지 제목', 'T2 공지 본문입니다.', '" & Cp949Rtf("T2 공지 본문입니다.").Replace("\", "\\").Replace("'", "''") & "', '0')")
         Scalar("INSERT IGNORE INTO nt (nt_ymd, nt_time, nt_title, nt_index, nt_etc3) VALUES ('20260101', 'T2-0002', 'T2 카페 공지', '0', 'https://cafe.example/t2/1')")
+        Scalar("INSERT IGNORE INTO nt (nt_ymd, nt_time, nt_title, nt_neyong, nt_index) VALUES ('20260101', 'T2-0005', 'T2 긴 공지', '" & String.Join(vbLf, Enumerable.Range(1, 50).Select(Function(n) "T2줄" & n & "끝")) & "', '0')")
         Dim bin = Path.Combine(Path.GetTempPath(), "t2-browser"), urls = Path.Combine(bin, "urls.txt")
         Dim oldPath = Environment.GetEnvironmentVariable("PATH")
         Dim t0 = Date.Now.AddSeconds(-1)
@@ -90,21 +91,30 @@ Public Class NoticeTests
         Try
             main = OpenMain()
             Dim shown = ""
-            Ui(Sub() DoubleClickRow(main.sprNotice, RowOf(main.sprNotice, 0, "T2 공지 제목")),
-               Function(f)
-                   Dim ns = TryCast(f, telteDex.frmNoticeShow)
-                   If ns Is Nothing Then Return False
-                   shown = ns.lblYmd.Text & "|" & ns.lblTitle.Text & "|" & ns.txtNotice.Text
-                   f.BeginInvoke(Sub()
-                                     ns.btnPrint.PerformClick()
-                                     f.Close()
-                                 End Sub)
-                   Return True
-               End Function)
+            ' Opens a notice by a double click in the list and prints it.
+            Dim openAndPrint = Sub(title As String)
+                                   Ui(Sub() DoubleClickRow(main.sprNotice, RowOf(main.sprNotice, 0, title)),
+                                      Function(f)
+                                          Dim ns = TryCast(f, telteDex.frmNoticeShow)
+                                          If ns Is Nothing Then Return False
+                                          shown = ns.lblYmd.Text & "|" & ns.lblTitle.Text & "|" & ns.txtNotice.Text
+                                          f.BeginInvoke(Sub()
+                                                            ns.btnPrint.PerformClick()
+                                                            f.Close()
+                                                        End Sub)
+                                          Return True
+                                      End Function)
+                               End Sub
+            openAndPrint("T2 공지 제목")
             Assert.Equal("2026-01-01|T2 공지 제목|T2 공지 본문입니다.", shown)
             Dim printed = TakePrinted(t0)
             Assert.Contains("T2 공지 제목", printed)
             Assert.Contains("T2 공지 본문입니다.", printed)
+
+            ' 50 body lines print on two sheets of 43 body rows, each line once.
+            openAndPrint("T2 긴 공지")
+            printed = TakePrinted(t0)
+            Assert.Equal(50, Enumerable.Range(1, 50).Count(Function(n) printed.Split({"T2줄" & n & "끝"}, StringSplitOptions.None).Length = 2))
 
             ' The cafe notice opens its address in the browser (a stand-in xdg-open on PATH writes it down), not the notice window.
             Directory.CreateDirectory(bin)
@@ -249,7 +259,7 @@ Public Class NoticeTests
                          loaded = add.txtTitle.Text & "|" & add.rtxtNotice.Text.Trim() & "|" & add.txtFile1.Text
                          add.txtTitle.Text = "T2 고친 공지"
                          add.cmdSave.PerformClick()
-                         edited = CStr(Scalar("SELECT CONCAT(COUNT(*), '|', MAX(nh_title), '|', MAX(TRIM(TRAILING '\n' FROM nh_notice)), '|', MAX(nh_file1)) FROM noticehosp WHERE nh_auto = " & auto)) & "|" & blob("nh_blob1")
+                         edited = CStr(Scalar("SELECT CONCAT(COUNT(*), '|', MAX(nh_title), '|', MAX(TRIM(TRAILING '\n' FROM nh_notice)), '|', MAX(nh_file1), '|', MAX(nh_extension1)) FROM noticehosp WHERE nh_auto = " & auto)) & "|" & blob("nh_blob1")
                      End Sub)
             Ui(Sub() DoubleClickRow(main.sprHNotice, RowOf(main.sprHNotice, 4, auto.ToString())),
                Function(f)
@@ -266,7 +276,7 @@ Public Class NoticeTests
                      End Sub)
             Assert.Equal("T2 하나 본문 add body bold|1|t2-add-첨부.txt|True|T2 add attachment", saved)
             Assert.Equal("T2 '등록' 공지|T2 하나 본문 add body bold|t2-add-첨부.txt", loaded)
-            Assert.Equal("1|T2 고친 공지|T2 하나 본문 add body bold|t2-add-첨부.txt|T2 add attachment", edited)
+            Assert.Equal("1|T2 고친 공지|T2 하나 본문 add body bold|t2-add-첨부.txt|.txt|T2 add attachment", edited)
             Assert.Equal("T2 고친 공지|T2 하나 본문 add body bold", shown)
             Assert.Equal(0L, deleted)
             Assert.Contains(Seen, Function(x) x.Contains("삭제가 완료되었습니다."))

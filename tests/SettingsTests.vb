@@ -90,9 +90,12 @@ Public Class SettingsTests
         Try
             Scalar("REPLACE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('정신과', 'notUseAutoProgress', '')")
             Scalar("DELETE FROM baselist WHERE bl_gubun = '진료실' AND bl_code = '타과선택'")
+            ' A saved 신병동 order shorter than the default list, and two voice-call computers.
+            Scalar("DELETE FROM baselist WHERE bl_gubun = '신병동_처방순서'; INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_etc1) VALUES " &
+                   "('신병동_처방순서', '03', '양방', '1'), ('신병동_처방순서', '01', '양방', '2'), ('VCall', 'T3PC-A', '01', ''), ('VCall', 'T3PC-B', '02', '')")
             Ui(Sub() BaseListDataRead())
 
-            Dim loaded As Boolean, tabCount, shownOk As Integer, ctrls As Integer, psychLoaded As Boolean
+            Dim loaded As Boolean, tabCount, shownOk As Integer, ctrls As Integer, psychLoaded As Boolean, orderRows As Integer
             ClickInto(Of telteDex.frmMasterSetting)(main.btnMasterSetting,
                 Sub(m)
                     loaded = m.LoadChk
@@ -117,6 +120,7 @@ Public Class SettingsTests
                     End With
                     m.UserMS_공통서식.chkCFPart.Checked = True
                     m.UserMS_공통서식.chkCF02.Checked = False
+                    orderRows = m.UserMS병동.sprNewBsDup.Sheets(0).RowCount
                     m.btnSave.PerformClick()
                 End Sub)
             Assert.True(loaded, "not every tab's Load_Data ran")
@@ -131,6 +135,8 @@ Public Class SettingsTests
             Assert.Equal("T3PACS", Bl("지원실", "PACS구분"))
             Assert.Equal("T3초진" & vbCrLf & "T3재진", Bl("접수실", "접수구분", "bl_etc1"))
             Assert.Equal("1", Bl("접수실", "접수구분사용"))
+            Assert.Equal(2, orderRows)
+            Assert.Equal("03,01", CStr(Scalar("SELECT GROUP_CONCAT(bl_code ORDER BY bl_etc1 + 0) FROM baselist WHERE bl_gubun = '신병동_처방순서'")))
 
             Dim back As New List(Of String)
             ClickInto(Of telteDex.frmMasterSetting)(main.btnMasterSetting,
@@ -141,21 +147,32 @@ Public Class SettingsTests
                         back.Add(.txtBohunID.Text & "," & .chk접수구분사용.Checked & "," & .sprJGubun.Sheets(0).Cells(0, 0).Text & "," & .sprJGubun.Sheets(0).Cells(1, 0).Text & "," & .sprJGubun.Sheets(0).Cells(2, 0).Text)
                     End With
                     back.Add(m.UserMS_공통서식.chkCFAll.Checked & "," & m.UserMS_공통서식.chkCF01.Checked & "," & m.UserMS_공통서식.chkCF02.Checked)
+                    ' A right click on T3PC-B's row while T3PC-A's is active, then 줄삭제 in its menu.
+                    With m.UserMS_음성호출
+                        Dim sh = .sprVoiceCall.Sheets(0)
+                        Dim rowOf = Function(pc As String) Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, sh.Columns("설정컴퓨터").Index).Text = pc)
+                        sh.SetActiveCell(rowOf("T3PC-A"), 0)
+                        RaiseCellEvent("CellClickEvent", .sprVoiceCall, rowOf("T3PC-B"), 0, MouseButtons.Right)
+                        .ContextMenuStrip1.Close()
+                        .줄삭제ToolStripMenuItem.PerformClick()
+                    End With
                     ' Saving the reloaded screen again keeps what it shows.
                     m.btnSave.PerformClick()
                 End Sub)
             Assert.Equal({"False,True", "T3PACS", "T3BOHUN,True,T3초진,T3재진,", "False,True,False"}, back)
             Assert.Equal("1 0 1 1 1 1 1", Bl("CFuse", "CFuse", "bl_etc1"))
+            Assert.Equal("01", Bl("VCall", "T3PC-A"))
+            Assert.Null(Bl("VCall", "T3PC-B"))
         Finally
             BaselistRestore()
             CloseMain(main)
         End Try
     End Sub
 
-    ''' <summary>Double-clicks a cell of a spread, as the mouse does.</summary>
-    Private Shared Sub DoubleClickCell(spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer)
-        Dim args = Activator.CreateInstance(GetType(FarPoint.Win.Spread.CellClickEventArgs), Flags, Nothing, New Object() {row, col, MouseButtons.Left, False, False}, Nothing)
-        Dim h = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField("CellDoubleClickEvent", Flags).GetValue(spr), [Delegate])
+    ''' <summary>Clicks (CellClickEvent) or double-clicks (CellDoubleClickEvent) a cell of a spread, as the mouse does.</summary>
+    Private Shared Sub RaiseCellEvent(evt As String, spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left)
+        Dim args = Activator.CreateInstance(GetType(FarPoint.Win.Spread.CellClickEventArgs), Flags, Nothing, New Object() {row, col, button, False, False}, Nothing)
+        Dim h = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField(evt, Flags).GetValue(spr), [Delegate])
         h.DynamicInvoke(spr, args)
     End Sub
 
@@ -181,12 +198,12 @@ Public Class SettingsTests
                     Dim sv = m.UserMS_네임밴드.sprNameBand_Sheet1
                     grid = String.Join(",", sv.Cells(0, 1).Text, sv.Cells(0, 2).Text, sv.Cells(1, 0).Text, sv.Cells(2, 0).Text,
                                        sv.Cells(1, 1).Text, sv.Cells(1, 2).Text, sv.Cells(2, 1).Text, sv.Cells(2, 2).Text)
-                    DoubleClickCell(m.UserMS_네임밴드.sprNameBand, 1, 3)
+                    RaiseCellEvent("CellDoubleClickEvent", m.UserMS_네임밴드.sprNameBand, 1, 3)
                     m.btnSave.PerformClick()
                     afterFirstSave = Bl("CustomNameBandPrint", "기본", "bl_etc1")
                     ' The save reloaded every tab: the refused entry is gone, so it is made again with its position.
-                    DoubleClickCell(m.UserMS_네임밴드.sprNameBand, 2, 2)
-                    DoubleClickCell(m.UserMS_네임밴드.sprNameBand, 1, 3)
+                    RaiseCellEvent("CellDoubleClickEvent", m.UserMS_네임밴드.sprNameBand, 2, 2)
+                    RaiseCellEvent("CellDoubleClickEvent", m.UserMS_네임밴드.sprNameBand, 1, 3)
                     sv.Cells(0, 3).Value = 30
                     m.btnSave.PerformClick()
                 End Sub, editor)
