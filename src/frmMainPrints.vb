@@ -1,475 +1,158 @@
+Imports DevExpress.XtraBars.FluentDesignSystem
+Imports FarPoint.CalcEngine
+Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
+Imports cspModCommon
 
 Partial Public Class frmMainPrints
     Inherits DevExpress.XtraBars.FluentDesignSystem.FluentDesignForm
 
-#Region "InitializeComponentPart2"
-    <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart2()
+    Private ReadOnly Property Sv As SheetView
+        Get
+            Return Me.sprTest.ActiveSheet
+        End Get
+    End Property
 
-        ' Sheet Cell 설정
-        
-        sprTest_Sheet1.Cells.Get(5, 6).VerticalAlignment = CellVerticalAlignment.Center
-        
-        sprTest_Sheet1.Cells.Get(5, 7).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 7).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 7).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 8).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 8).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 8).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 9).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 9).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 9).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 10).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 10).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 10).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 11).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 11).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 11).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 12).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 12).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 12).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 13).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 13).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 13).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 14).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 14).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 14).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 15).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 15).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 15).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 16).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 16).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 16).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 17).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 17).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 17).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 18).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 18).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 18).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 19).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 19).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 19).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 20).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 20).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 20).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 21).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 21).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 21).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 22).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 22).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 22).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 23).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 23).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 23).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 24).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 24).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 24).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 25).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 25).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 25).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 26).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 26).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 26).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 27).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 27).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 27).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 28).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 28).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 28).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 29).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 29).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 29).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 30).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 30).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 30).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 31).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 31).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 31).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 32).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 32).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 32).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 33).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 33).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 33).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 35).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(5, 35).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(5, 35).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 0).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 0).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 0).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 1).ColumnSpan = 4
-        sprTest_Sheet1.Cells.Get(6, 1).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 1).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(6, 1).RowSpan = 2
-        sprTest_Sheet1.Cells.Get(6, 1).Tag = ""
-        sprTest_Sheet1.Cells.Get(6, 1).Value = "일 자 :"
-        sprTest_Sheet1.Cells.Get(6, 1).VerticalAlignment = CellVerticalAlignment.Bottom
-        sprTest_Sheet1.Cells.Get(6, 2).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 2).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(6, 2).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 3).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 3).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(6, 3).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 4).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 4).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(6, 4).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 5).ColumnSpan = 30
-        sprTest_Sheet1.Cells.Get(6, 5).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 5).HorizontalAlignment = CellHorizontalAlignment.Left
-        sprTest_Sheet1.Cells.Get(6, 5).RowSpan = 2
-        sprTest_Sheet1.Cells.Get(6, 5).Tag = "일자"
-        sprTest_Sheet1.Cells.Get(6, 5).VerticalAlignment = CellVerticalAlignment.Bottom
-        sprTest_Sheet1.Cells.Get(6, 6).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 6).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 6).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 7).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 7).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 7).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 8).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 8).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 8).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 9).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 9).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 9).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 10).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 10).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 10).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 11).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 11).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 11).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 12).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 12).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 12).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 13).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 13).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 13).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 14).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 14).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 14).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 15).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 15).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 15).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 16).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 16).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 16).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 17).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 17).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 17).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 18).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 18).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 18).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 19).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 19).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 19).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 20).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 20).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 20).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 21).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 21).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 21).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 22).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 22).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 22).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 23).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 23).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 23).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 24).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 24).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 24).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 25).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 25).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 25).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 26).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 26).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 26).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 27).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 27).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 27).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 28).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 28).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 28).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 29).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 29).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 29).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 30).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 30).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 30).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 31).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 31).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 31).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 32).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 32).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 32).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 33).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 33).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 33).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 35).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(6, 35).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(6, 35).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 0).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 0).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 0).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 1).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 1).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(7, 1).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 2).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 2).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(7, 2).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 3).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 3).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(7, 3).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 4).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 4).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(7, 4).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 5).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 5).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 5).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 6).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 6).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 6).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 7).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 7).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 7).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 8).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 8).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 8).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 9).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 9).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 9).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 10).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 10).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 10).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 11).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 11).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 11).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 12).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 12).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 12).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 13).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 13).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 13).Value = " "
-        sprTest_Sheet1.Cells.Get(7, 13).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 14).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 14).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 14).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 15).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 15).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 15).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 16).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 16).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 16).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 17).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 17).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 17).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 18).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 18).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 18).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 19).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 19).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 19).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 20).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 20).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 20).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 21).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 21).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 21).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 22).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 22).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 22).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 23).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 23).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 23).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 24).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 24).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 24).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 25).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 25).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 25).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 26).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 26).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 26).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 27).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 27).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 27).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 28).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 28).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 28).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 29).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 29).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 29).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 30).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 30).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 30).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 31).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 31).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 31).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 32).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 32).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 32).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 33).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 33).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 33).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 35).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(7, 35).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(7, 35).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 0).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 0).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 0).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 1).ColumnSpan = 4
-        sprTest_Sheet1.Cells.Get(8, 1).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 1).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(8, 1).RowSpan = 2
-        sprTest_Sheet1.Cells.Get(8, 1).Tag = ""
-        sprTest_Sheet1.Cells.Get(8, 1).Value = "제 목 :"
-        sprTest_Sheet1.Cells.Get(8, 1).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 2).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 2).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(8, 2).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 3).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 3).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(8, 3).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 4).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 4).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(8, 4).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 5).ColumnSpan = 30
-        sprTest_Sheet1.Cells.Get(8, 5).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 5).HorizontalAlignment = CellHorizontalAlignment.Left
-        sprTest_Sheet1.Cells.Get(8, 5).RowSpan = 2
-        sprTest_Sheet1.Cells.Get(8, 5).Tag = "제목"
-        sprTest_Sheet1.Cells.Get(8, 5).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 6).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 6).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 6).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 7).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 7).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 7).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 8).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 8).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 8).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 9).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 9).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 9).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 10).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 10).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 10).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 11).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 11).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 11).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 12).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 12).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 12).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 13).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 13).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 13).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 14).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 14).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 14).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 15).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 15).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 15).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 16).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 16).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 16).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 17).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 17).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 17).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 18).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 18).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 18).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 19).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 19).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 19).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 20).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 20).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 20).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 21).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 21).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 21).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 22).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 22).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 22).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 23).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 23).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 23).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 24).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 24).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 24).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 25).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 25).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 25).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 26).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 26).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 26).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 27).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 27).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 27).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 28).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 28).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 28).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 29).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 29).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 29).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 30).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 30).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 30).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 31).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 31).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 31).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 32).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 32).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 32).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 33).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 33).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 33).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 35).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(8, 35).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(8, 35).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 0).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 0).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 0).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 1).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 1).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(9, 1).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 2).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 2).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(9, 2).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 3).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 3).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(9, 3).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 4).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 4).HorizontalAlignment = CellHorizontalAlignment.Right
-        sprTest_Sheet1.Cells.Get(9, 4).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 5).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 5).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 5).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 6).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 6).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 6).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 7).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 7).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 7).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 8).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 8).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 8).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 9).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 9).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 9).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 10).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 10).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 10).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 11).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 11).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 11).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 12).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 12).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 12).VerticalAlignment = CellVerticalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 13).Font = New Font("돋움", 10.0!, FontStyle.Bold)
-        sprTest_Sheet1.Cells.Get(9, 13).HorizontalAlignment = CellHorizontalAlignment.Center
-        sprTest_Sheet1.Cells.Get(9, 13).VerticalAlignment = CellVerticalAlignment.Center
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' The title block sits in rows 6 to 9 and the body starts at row 12; Print depends on that
+    ''' layout.
+    ''' </summary>
+    Public Sub NoticeShowPrintSetting(nt As NtModel)
+        Sv.VerticalGridLine = New GridLine(GridLineType.None)
+        Sv.HorizontalGridLine = New GridLine(GridLineType.None)
+
+        Call CellSet(Sv.Cells(6, 1), "등 록 일 자 :", 3, 3, New Font("굴림", 10, FontStyle.Bold))
+        Sv.AddSpanCell(6, 1, 2, 4)
+        Call DataCellSet(Sv.Cells(6, 5), "등록일자", 1, 3, New Font("굴림", 9, FontStyle.Bold))
+        Sv.AddSpanCell(6, 5, 2, 29)
+        ' This call writes over the empty text that DataCellSet just set on the same cell, while
+        ' the tag stays.
+        Call CellSetTxt(Sv.Cells(6, 5), nt.Ymd, 1, 3, New Font("굴림", 9, FontStyle.Bold))
+        Sv.AddSpanCell(6, 5, 2, 29)
+
+        Call CellSet(Sv.Cells(8, 1), "제      목 :", 3, 2, New Font("굴림", 12, FontStyle.Bold))
+        Sv.AddSpanCell(8, 1, 2, 4)
+        Call DataCellSet(Sv.Cells(8, 5), "제 목", 1, 2, New Font("굴림", 15, FontStyle.Bold))
+        Sv.AddSpanCell(8, 5, 2, 29)
+        Call CellSetTxt(Sv.Cells(8, 5), nt.Title, 1, 2, New Font("굴림", 15, FontStyle.Bold))
+        Sv.AddSpanCell(8, 5, 2, 29)
+
+        Call CellSet(Sv.Cells(11, 1), "내        용", 1, 2, New Font("굴림", 9, FontStyle.Bold))
+        Sv.AddSpanCell(11, 1, 1, 29)
+        Call Print(nt.Neyong)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the body rows and prints a sheet each time they run out.
+    ''' </summary>
+    Private Sub Print(neyong As String)
+        ' Each element of the list becomes one sheet row, so the 750 width and the 9pt font set
+        ' how much text fits on a line.
+        Dim arr As List(Of String) = CsString.SplitWidth(neyong, New Font("굴림", 9), 750)
+
+        Dim r As Integer = 12
+        Dim p As Integer = 1
+        Dim mPageSize As Integer = 54
+
+        For i As Integer = 0 To arr.Count - 1
+            If r > 5 Then
+                Call CellSetTxt(Sv.Cells(r, 1), "", 1, 1, New Font("굴림", 9, FontStyle.Bold))
+            End If
+            Call CellSetTxt(Sv.Cells(r, 1), arr(i), 1, 1, New Font("굴림", 9, FontStyle.Bold))
+            Sv.AddSpanCell(r, 1, 1, 34)
+            r = r + 1
+            ' Rows 12 through 54 hold the body, so a full page carries 43 lines; 100 lines print
+            ' as pages of 43, 43 and 14.
+            If r > mPageSize Then
+                fprint(Me.sprTest, Sv, True)
+                Sv.ClearRange(12, 1, mPageSize - 11, 1, True)
+
+                ' Later pages reuse the same rows and write over them, keeping the header rows 6
+                ' to 9 in place.
+                r = 12
+                p += 1
+            End If
+
+        Next
+
+        ' Prints only if rows were written after the last page went out, so a line count that is
+        ' an exact multiple of 43 adds no blank page.
+        If r > 12 Then
+            fprint(Me.sprTest, Sv, True)
+        End If
+    End Sub
+
+    Private Sub fprint(ByVal Spread As FpSpread, Sv As SheetView,
+                          Optional ByVal print As Boolean = False, Optional ByVal preview As Boolean = False,
+                          Optional ByVal pageadd As Boolean = False, Optional ByVal pageLands As Boolean = False)
+        '페이지를 추가시킴(여기는 하드코딩) 행단위임
+        If pageadd Then
+            Spread.Sheets(0).SetRowPageBreak(56, True)
+
+        End If
+        With Sv.PrintInfo
+            .Margin.Top = 30
+            .ShowColumnHeader = PrintHeader.Show
+            .ShowRowHeader = PrintHeader.Show
+            .Centering = Centering.Horizontal
+            If pageLands = True Then
+                .Orientation = PrintOrientation.Landscape
+            End If
+            .ShowColor = True          'W 칼라 사용
+            .ShowBorder = False       'W 테두리 사용
+            Dim rules As New SmartPrintRulesCollection
+            rules.Add(New BestFitColumnRule(ResetOption.None))    ''크기조정 X
+            ' The scale can drop from 1 to 0.3 in steps of 0.01 until the sheet fits the single
+            ' page width set below.
+            rules.Add(New ScaleRule(ResetOption.None, 1, 0.3, 0.01))
+            .SmartPrintRules = rules
+            .SmartPrintPagesWide = 1
+            .Preview = preview
+            .UseSmartPrint = True
+        End With
+
+        If print Then
+            Spread.SafePrint(Spread, 0)
+        End If
 
     End Sub
-#End Region
 
+    Private Sub CellSet(ByVal Cell As Cell, ByVal Text As String,
+                        Optional ByVal H_align As Integer = 2, Optional ByVal V_align As Integer = 2,
+                        Optional tFont As Font = Nothing)
+        Cell.Text = Text
+        Cell.HorizontalAlignment = H_align
+        Cell.VerticalAlignment = V_align
+        If tFont IsNot Nothing Then Cell.Font = tFont
+    End Sub
+
+    Private Sub CellSetTxt(ByVal Cell As Cell, ByVal Text As String,
+                           Optional ByVal H_align As Integer = 2, Optional ByVal V_align As Integer = 2,
+                           Optional ByVal tFont As Font = Nothing, Optional ByVal MultiLine As Boolean = False)
+        Cell.Text = Text
+        Cell.HorizontalAlignment = H_align
+        Cell.VerticalAlignment = V_align
+        If tFont IsNot Nothing Then Cell.Font = tFont
+        Dim Txt As New TextCellType With {.Multiline = MultiLine, .WordWrap = MultiLine}
+        Cell.CellType = Txt
+        Txt.MaxLength = Integer.MaxValue
+    End Sub
+
+    Private Sub DataCellSet(ByVal Cell As Cell, ByVal Tag As String,
+                            Optional ByVal H_align As Integer = 1, Optional ByVal V_algin As Integer = 2,
+                            Optional ByVal tFont As Font = Nothing, Optional ByVal MultiLine As Boolean = False)
+        Cell.Text = ""
+        Cell.Tag = Tag
+        Cell.HorizontalAlignment = H_align
+        Cell.VerticalAlignment = V_algin
+        If tFont IsNot Nothing Then Cell.Font = tFont
+        Dim Txt As New TextCellType With {.Multiline = MultiLine, .WordWrap = MultiLine}
+        Cell.CellType = Txt
+        Txt.MaxLength = Integer.MaxValue
+    End Sub
 End Class

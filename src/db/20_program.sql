@@ -7,7 +7,7 @@ SET NAMES utf8mb4;
 CREATE DATABASE IF NOT EXISTS cs2002 CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
 USE cs2002;
 
--- 메뉴: frmMain.3.vb MainMenuTagSetting/Create_MtPnlSubItems, frmMain.4.vb ProgramRead, clsProNewChg.
+-- 메뉴: frmMain.ChecksAndMenu.vb MainMenuTagSetting/Create_MtPnlSubItems, frmMain.MenuPathAndNotices.vb ProgramRead, clsProNewChg.
 -- pro_index 0 = main tile (pro_group = tile caption), 1 = sub-group tile, 2 = program.
 -- A sub-group row and its programs share pro_groupseq; its programs have pro_subgroupseq <> 0.
 -- Programs directly under a main tile have pro_subgroupseq = 0.
@@ -197,7 +197,7 @@ INSERT IGNORE INTO pronew (pro_seq, pro_code, pro_index, pro_group, pro_myung, p
 (12, 'M0M0000011', '2', '업데이트', 'DUR설치',              9, 0, '0'),
 (12, 'M0M0000012', '2', '업데이트', '공단공인인증서저장',  10, 0, '0');
 
--- 권한: frmMain.3.vb (tiles of users other than ADMINISTRATOR/@SUPER), cspLogin authReadFromID.
+-- 권한: frmMain.ChecksAndMenu.vb (tiles of users other than ADMINISTRATOR/@SUPER), cspLogin authReadFromID.
 CREATE TABLE IF NOT EXISTS authnew (
     auth_user     VARCHAR(30)  NOT NULL,
     auth_promyung VARCHAR(100) NOT NULL,
@@ -215,7 +215,7 @@ INSERT IGNORE INTO authnew (auth_user, auth_promyung, auth_auth, auth_select, au
 SELECT DISTINCT 'ADMINISTRATOR', pro_myung, '1', '1', '1', '1', '1', '1'
 FROM pronew WHERE pro_index = '2';
 
--- 의사: frmMain.4.vb mainSaupSeek, frmMain.2.vb clickStoreVisible, UserMS_음성호출 (DoctorData).
+-- 의사: frmMain.MenuPathAndNotices.vb mainSaupSeek, frmMain.Load.vb clickStoreVisible, UserMS_음성호출 (DoctorData).
 CREATE TABLE IF NOT EXISTS doctor (
     doctor_code   VARCHAR(10)  NOT NULL,
     doctor_myung  VARCHAR(50)  NOT NULL DEFAULT '',
@@ -237,7 +237,7 @@ CREATE TABLE IF NOT EXISTS computer (
     PRIMARY KEY (computer_name)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 프로그램 공지사항: frmMain.4.vb NoticeLoad; the columns of modMain.ntCreate and its ALTER.
+-- 프로그램 공지사항: frmMain.MenuPathAndNotices.vb NoticeLoad; the columns of modMain.ntCreate and its ALTER.
 CREATE TABLE IF NOT EXISTS nt (
     nt_ymd      VARCHAR(8)   NOT NULL,
     nt_time     VARCHAR(8)   NOT NULL,
@@ -256,7 +256,7 @@ CREATE TABLE IF NOT EXISTS nt (
     KEY ntIndex1 (nt_index, nt_ymd, nt_time)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 병원 공지사항: frmMain.4.vb noticeHospLoad, frmNoticeAdd, modMain noticeReadFromAuto/nhAutoSeek.
+-- 병원 공지사항: frmMain.MenuPathAndNotices.vb noticeHospLoad, frmNoticeAdd, modMain noticeReadFromAuto/nhAutoSeek.
 CREATE TABLE IF NOT EXISTS noticehosp (
     nh_auto        INT          NOT NULL AUTO_INCREMENT,
     nh_ymd         VARCHAR(8)   NOT NULL DEFAULT '',
@@ -288,7 +288,7 @@ CREATE TABLE IF NOT EXISTS kt (
     PRIMARY KEY (kt_code)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 쪽지: frmMain.5.vb TagMessage (me_susin = receiver, me_gubun '1' = received, me_chk '0' = unread).
+-- 쪽지: frmMain.NoticesMessagesAndSettings.vb TagMessage (me_susin = receiver, me_gubun '1' = received, me_chk '0' = unread).
 CREATE TABLE IF NOT EXISTS me (
     me_auto   INT          NOT NULL AUTO_INCREMENT,
     me_ymd    VARCHAR(8)   NOT NULL DEFAULT '',
@@ -302,7 +302,7 @@ CREATE TABLE IF NOT EXISTS me (
     KEY me_susin (me_susin, me_gubun, me_ymd)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 판독요청: frmMain.5.vb ReadingRequest.
+-- 판독요청: frmMain.NoticesMessagesAndSettings.vb ReadingRequest.
 CREATE TABLE IF NOT EXISTS reading (
     re_auto           INT        NOT NULL AUTO_INCREMENT,
     re_request_inymd  VARCHAR(8) NOT NULL DEFAULT '',
@@ -312,7 +312,7 @@ CREATE TABLE IF NOT EXISTS reading (
     KEY reading_inymd (re_request_inymd)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 일회성 변환 기록: frmMain.5.vb TableCheckLogExists/TableCheckLogInsert (REPLACE INTO by version).
+-- 일회성 변환 기록: frmMain.NoticesMessagesAndSettings.vb TableCheckLogExists/TableCheckLogInsert (REPLACE INTO by version).
 CREATE TABLE IF NOT EXISTS tablechecklog (
     kcl_version  VARCHAR(50)  NOT NULL,
     kcl_computer VARCHAR(100) NOT NULL DEFAULT '',
@@ -322,7 +322,7 @@ CREATE TABLE IF NOT EXISTS tablechecklog (
     PRIMARY KEY (kcl_version)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 활력징후: frmMain.3.vb VitalConv.
+-- 활력징후: frmMain.ChecksAndMenu.vb VitalConv.
 CREATE TABLE IF NOT EXISTS vs (
     vs_auto  INT         NOT NULL AUTO_INCREMENT,
     vs_chart VARCHAR(20) NOT NULL DEFAULT '',
@@ -331,7 +331,7 @@ CREATE TABLE IF NOT EXISTS vs (
     PRIMARY KEY (vs_auto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 요양병원 환자분류: frmMain.3.vb LtcDrgList_ADL_Setting.
+-- 요양병원 환자분류: frmMain.ChecksAndMenu.vb LtcDrgList_ADL_Setting.
 CREATE TABLE IF NOT EXISTS ltcdrglist (
     ldl_auto  INT         NOT NULL AUTO_INCREMENT,
     ldl_chart VARCHAR(20) NOT NULL DEFAULT '',
@@ -362,7 +362,7 @@ CREATE TABLE IF NOT EXISTS proupdateclient (
     PRIMARY KEY (puc_computername, puc_version)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- 중앙서버 "cpm" stand-in (CsMariaServer("cpm"), frmMain.5.vb Server2Con: SuClient.ini [CPM]).
+-- 중앙서버 "cpm" stand-in (CsMariaServer("cpm"), frmMain.NoticesMessagesAndSettings.vb Server2Con: SuClient.ini [CPM]).
 -- cs: one row per customer; cs_gubun '001' = hospital, cs_code = 요양기관번호,
 -- cs_asymd = end date (yyyyMMdd) of the A/S contract, '' = none; cs_etc35 = 'Y' when start was refused;
 -- cs_testupdate '1' = test updates. It holds no row: no hospital has an A/S contract.
