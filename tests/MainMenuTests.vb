@@ -3,8 +3,8 @@ Imports System.Reflection
 Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Metro
 
-''' <summary>frmMain's tile menu (J14, J15), ProgramLoad through tiles and menus (J16), the drop-down menus and their buttons
-''' (J20, J21, J22), F1 (J12) and the window events.</summary>
+''' <summary>frmMain's tile menu, ProgramLoad through tiles and menus, the drop-down menus and their buttons,
+''' F1 and the window events.</summary>
 Public Class MainMenuTests
 
     ''' <summary>Opens frmMain as the program does and closes the pop-ups its Load opens (PDS, add-on service).</summary>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports FarPoint.Win.Spread
 
-''' <summary>The central and hospital notices of frmMain (J17, J18), their search, and the notice editor frmNoticeAdd (J19).</summary>
+''' <summary>The central and hospital notices of frmMain, their search, and the notice editor frmNoticeAdd.</summary>
 Public Class NoticeTests
 
     ''' <summary>Each test starts without the T2 rows that an interrupted run may have left.</summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>The start from Sub Main (J1, J9, J10) and the command-line EMR viewer (J4).</summary>
+''' <summary>The start from Sub Main and the command-line EMR viewer.</summary>
 Public Class StartTests
 
     Private Shared Function RunProgram(args As String, waitMs As Integer) As Process
