@@ -188,7 +188,7 @@ Partial Public Class frmMain
         Me.btnMasterSetting.Visible = myVisible OrElse CurrentUserRecord.Part = "9"
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         SkinSetting()
         VisibleControlsOfAccount()
