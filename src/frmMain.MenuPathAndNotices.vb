@@ -57,12 +57,14 @@ Partial Public Class frmMain
         PnlCtrl.SuspendLayout()
         Dim oldCtrls(PnlCtrl.Controls.Count - 1) As Control
         PnlCtrl.Controls.CopyTo(oldCtrls, 0)
-        PnlCtrl.Controls.Clear()
+        ' Each font is read while its label is still on the panel, so a label without a font of
+        ' its own gives the panel's, which is kept.
         For Each oldCtrl As Control In oldCtrls
             Dim oldFont As Font = oldCtrl.Font
             oldCtrl.Dispose()
             If oldFont IsNot PnlCtrl.Font Then oldFont.Dispose()
         Next
+        PnlCtrl.Controls.Clear()
         For irow = 0 To UBound(tpMenu)
             If irow > 0 Then LabelAdd(">", "", New Font("돋움", 12))
             LabelAdd(tpMenu(irow).Item1, tpMenu(irow).Item2, New Font("돋움", 12))
