@@ -363,7 +363,7 @@ Module modMain
 
                 Dim tFileInfo As New IO.FileInfo(CompareVersion)
 
-                Dim fileVersionCheck As Boolean = Not System.IO.File.Exists(CompareVersion) OrElse Not (FileVersionInfo.GetVersionInfo(CompareVersion).FileVersion = DownVersion)
+                Dim fileVersionCheck As Boolean = Not tFileInfo.Exists OrElse Not (FileVersionInfo.GetVersionInfo(CompareVersion).FileVersion = DownVersion)
                 Dim fileTimeCheck As Boolean = Not tFileInfo.LastWriteTime = DownWriteTime
 
                 ':: 파일이 없으면 다운로드
