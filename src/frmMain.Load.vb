@@ -262,22 +262,21 @@ Partial Public Class frmMain
         If Not strMachine = "" Then
             If cspModCommon.ClsBaseList.Exists(strMachine, My.Computer.Name) Then
                 Task.Run(Sub()
-                             Try
-                                 ' This loop has no exit condition. It checks the connection every
-                                 ' 3 seconds and reconnects when it has dropped. Any exception
-                                 ' ends the loop for good after logging, and no later retry
-                                 ' happens.
-                                 While True
+                             ' This loop has no exit condition. It checks the connection every
+                             ' 3 seconds and reconnects when it has dropped. An exception is
+                             ' logged and the next check tries again.
+                             While True
+                                 Try
                                      If Not CallManagerSocketClient.IsConnected Then
                                          CallManagerSocketClient.CreateSocket()
                                          CallManagerSocketClient.Start()
                                      End If
+                                 Catch ex As Exception
+                                     Utils.LogUtils.Save(ex.ToString)
+                                 End Try
 
-                                     Thread.Sleep(3000)
-                                 End While
-                             Catch ex As Exception
-                                 Utils.LogUtils.Save(ex.ToString)
-                             End Try
+                                 Thread.Sleep(3000)
+                             End While
 
                          End Sub)
             End If
