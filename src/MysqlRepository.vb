@@ -85,7 +85,8 @@ REVOKE ALL ON cs2002.inputlog FROM 'pacs'@'%';"
         Dim mySqls = New List(Of String)
         ' Each statement repeats the IDENTIFIED BY clause, so the 'pacs' password is set again
         ' with every table grant.
-        tables.ForEach(Sub(table) mySqls.Add($"GRANT Select, Insert, Update, Delete, Alter, Create ON cs2002.{table} TO 'pacs'@'%' IDENTIFIED BY '<PACS_PASSWORD>';"))
+        Dim pacsPwd = MySqlHelper.EscapeString(My.Settings.PACS_PWD)
+        tables.ForEach(Sub(table) mySqls.Add($"GRANT Select, Insert, Update, Delete, Alter, Create ON cs2002.{table} TO 'pacs'@'%' IDENTIFIED BY '{pacsPwd}';"))
 
         Dim mySql = String.Join(vbCrLf, mySqls)
         Call modCommon.My_EXECUTE(modCommon.myCon, mySql, "mysql")

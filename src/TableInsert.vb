@@ -42,10 +42,11 @@ Friend Class TableInsert
         My_EXECUTE(myCon, SQL, WSREC.DBDir)
 
         If MySqlUserExists("lab") = False Then
+            Dim labPwd As String = EscapeSqlValue(My.Settings.LAB_PWD)
             SQL =
-            "
-  GRANT Select, Insert, Update, Delete, Alter, Create, Drop ON cs2002.* TO 'lab'@'%' IDENTIFIED BY 'lab';
-  GRANT Select, Insert, Update, Delete, Alter, Create, Drop ON cs2002.* TO 'lab'@'localhost' IDENTIFIED BY 'lab';"
+            $"
+  GRANT Select, Insert, Update, Delete, Alter, Create, Drop ON cs2002.* TO 'lab'@'%' IDENTIFIED BY '{labPwd}';
+  GRANT Select, Insert, Update, Delete, Alter, Create, Drop ON cs2002.* TO 'lab'@'localhost' IDENTIFIED BY '{labPwd}';"
             My_EXECUTE(myCon, SQL, WSREC.DBDir)
         End If
 

@@ -55,6 +55,24 @@ Namespace My
                 Return CType(Me("DB_PWD"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("lab")>
+        Public ReadOnly Property LAB_PWD() As String
+            Get
+                Return CType(Me("LAB_PWD"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("<PACS_PASSWORD>")>
+        Public ReadOnly Property PACS_PWD() As String
+            Get
+                Return CType(Me("PACS_PWD"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
